@@ -1,0 +1,277 @@
+Imports System.Data
+Imports System.Data.OleDb
+Imports System.Runtime.Serialization.Formatters.Binary
+Imports System.Drawing.Printing
+Imports Microsoft.VisualBasic
+
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Private phase As String
+    Private Const historylimit As Integer = 999
+    Private Const fat_kcal As Double = 9.3
+    Private objDataView As DataView
+    Private objCM As CurrencyManager
+
+    Friend WithEvents NumericUpDown6 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown24 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown25 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown26 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown27 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown28 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown29 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents CheckBox14 As System.Windows.Forms.CheckBox
+    Friend WithEvents MenuItem27 As System.Windows.Forms.MenuItem
+    Friend WithEvents TextBox46 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox47 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox48 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox49 As System.Windows.Forms.TextBox
+    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Button25 As System.Windows.Forms.Button
+    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents NumericUpDown5 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents NumericUpDown1 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown2 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents NumericUpDown4 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents TextBox31 As System.Windows.Forms.TextBox
+
+    Private Sub CheckBox14_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox14.CheckedChanged
+        ' Only unchecking refreshes the list. Checking just enables the six inputs.
+        If CheckBox14.Checked = True Then
+            NumericUpDown24.Enabled = True
+            NumericUpDown25.Enabled = True
+            NumericUpDown26.Enabled = True
+            NumericUpDown27.Enabled = True
+            NumericUpDown28.Enabled = True
+            NumericUpDown29.Enabled = True
+        Else
+            NumericUpDown24.Enabled = False
+            NumericUpDown25.Enabled = False
+            NumericUpDown26.Enabled = False
+            NumericUpDown27.Enabled = False
+            NumericUpDown28.Enabled = False
+            NumericUpDown29.Enabled = False
+            updatelistview4()
+        End If
+    End Sub
+
+    Private Sub Button50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button50.Click
+        updatelistview4()
+    End Sub
+
+    Private Sub showlivsmedelsource()
+        MsgBox("Delar av livsmedelsförteckningen innehåller information hämtad från Livsmedelsverkets livsmedelsdatabas, version 02.2.", MsgBoxStyle.Information, "Info")
+    End Sub
+
+    Private Sub MenuItem27_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem27.Click
+        ' The menu check state and the tab tooltips are kept in step.
+        MenuItem27.Checked = Not MenuItem27.Checked
+        TabControl1.ShowToolTips = MenuItem27.Checked
+    End Sub
+
+    Private Sub makediaryentry(ByVal newactivity As String)
+        Dim i, j, k, l, m As Integer
+        Dim myReason, myPlace, diaryentryname, diarydate As String
+        Dim RecDialog11 As Object
+
+        If False And (getNbrOfEntries("Dagbok") >= historylimit) Then
+            MsgBox("Den här versionen av Formfixaren tillåter bara " & historylimit & " inlägg i dagboken.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Versionsbegränsning")
+            Exit Sub
+        End If
+
+        Dim mydur As TimeSpan
+        Dim Form10 As New Form10
+
+        Button25.Enabled = False
+        ' NumericUpDown.Value throws if the date or time falls outside the control's Minimum or
+        ' Maximum. Form10's ranges must therefore admit the current year, month, day, hour and
+        ' minute.
+        Form10.NumericUpDown2.Value = Today.Year.ToString
+        Form10.NumericUpDown3.Value = Today.Month.ToString
+        Form10.NumericUpDown4.Value = Today.Day.ToString
+        Form10.NumericUpDown1.Value = Now.Hour.ToString
+        Form10.NumericUpDown5.Value = Now.Minute.ToString
+        ' The dialog offers the same choices as ComboBox2.
+        For l = 0 To ComboBox2.Items.Count - 1
+            Form10.ComboBox1.Items.Add(ComboBox2.Items(l))
+        Next
+        ' An empty activity leaves the dialog's combo text as it is.
+        If newactivity.Length > 0 Then Form10.ComboBox1.Text = newactivity
+        RecDialog11 = Form10.ShowDialog(Me)
+        If RecDialog11 = DialogResult.OK Then
+            m = Convert.ToInt32(Form10.NumericUpDown2.Value)
+            k = Convert.ToInt32(Form10.NumericUpDown3.Value)
+            i = Convert.ToInt32(Form10.NumericUpDown4.Value)
+            j = Convert.ToInt32(Form10.NumericUpDown1.Value)
+            l = Convert.ToInt32(Form10.NumericUpDown5.Value)
+            myReason = Form10.TextBox1.Text
+            myPlace = Form10.ComboBox1.Text
+            diaryentryname = Form10.NumericUpDown6.Value
+
+            diarydate = mydateform(m, k, i)
+            If j < 10 Then j = "0" & j
+            If l < 10 Then l = "0" & l
+            ' The hour and minute chosen become a TimeSpan. For example, 14 and 5 give 14:05:00.
+            Dim timespent As TimeSpan = New System.TimeSpan(j, l, 0)
+
+            mydur = timespent
+        End If
+
+        If RecDialog11 <> DialogResult.Abort Then
+            'add entry
+            addtodb6(diarydate, mydur, myPlace, diaryentryname, myReason)
+            updatelistview4()
+            getactivitiesfromdb()
+        End If
+
+        ' ShowDialog does not dispose the form when it closes, so this releases its resources.
+        Form10.Dispose()
+    End Sub
+
+    Private Sub TextBox12_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox12.TextChanged
+        ' While startup is set, edits do not trigger a recalculation. An empty box is ignored, so
+        ' clearing the field before typing raises no error.
+        If (startup = True) Or (TextBox12.Text.Length = 0) Then Exit Sub
+        Dim a As Double = 0
+        Try
+            a = CType(TextBox12.Text, Double)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        ' A value outside 0 to 100 is reported and setnutrients is skipped. Nothing here checks
+        ' that the three percentages add up to 100.
+        If (a > 100) Or (a < 0) Then
+            MsgBox("Energiprocenten för ett enskilt näringsämne måste vara mellan 0 och 100!", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Ogiltig E%")
+            Exit Sub
+        End If
+        setnutrients(phase)
+    End Sub
+
+    Private Sub TextBox13_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox13.TextChanged
+        If (startup = True) Or (TextBox13.Text.Length = 0) Then Exit Sub
+        Dim a As Double = 0
+        Try
+            a = CType(TextBox13.Text, Double)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        If (a > 100) Or (a < 0) Then
+            MsgBox("Energiprocenten för ett enskilt näringsämne måste vara mellan 0 och 100!", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Ogiltig E%")
+            Exit Sub
+        End If
+        setnutrients(phase)
+    End Sub
+
+    Private Sub TextBox14_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox14.TextChanged
+        If (startup = True) Or (TextBox14.Text.Length = 0) Then Exit Sub
+        Dim a As Double = 0
+        Try
+            a = CType(TextBox14.Text, Double)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+        If (a > 100) Or (a < 0) Then
+            MsgBox("Energiprocenten för ett enskilt näringsämne måste vara mellan 0 och 100!", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Ogiltig E%")
+            Exit Sub
+        End If
+        setnutrients(phase)
+    End Sub
+
+    Private Sub warnaboutintake()
+        Dim maxfat, maxprot, maxcarb As Double
+        Dim overstring As String
+
+        ' If any of the three limits is not a number, no warning is shown at all.
+        Try
+            maxcarb = CType(TextBox1.Text, Double)
+            maxprot = CType(TextBox2.Text, Double)
+            maxfat = CType(TextBox3.Text, Double)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+
+        overstring = ""
+
+        If totintag(0) > maxcarb Then overstring = overstring & "Du har överskridit ditt tillåtna dagliga intag av kolhydrater med " & Math.Round(totintag(0) - maxcarb, 2) & " kcal!" & vbNewLine
+        If totintag(1) > maxprot Then overstring = overstring & "Du har överskridit ditt tillåtna dagliga intag av protein med " & Math.Round(totintag(1) - maxprot, 2) & " kcal!" & vbNewLine
+        If totintag(2) > maxfat Then overstring = overstring & "Du har överskridit ditt tillåtna dagliga intag av fett med " & Math.Round(totintag(2) - maxfat, 2) & " kcal!"
+        ' The message box appears only when at least one limit is exceeded, and it lists every
+        ' exceeded nutrient together.
+        If overstring.Length > 0 Then MsgBox(overstring, , "Intagsöverskridning")
+    End Sub
+
+    Private Sub TextBox46_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox46.TextChanged
+        TextBox46.Refresh()
+        updateselectedkcal()
+    End Sub
+    Private Sub TextBox47_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox47.TextChanged
+        TextBox47.Refresh()
+        updateselectedkcal()
+    End Sub
+    Private Sub TextBox48_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox48.TextChanged
+        TextBox48.Refresh()
+        updateselectedkcal()
+    End Sub
+    Private Sub updateselectedkcal()
+        Try
+            Dim prot100 As Double = CType(TextBox46.Text, Double)
+            Dim carb100 As Double = CType(TextBox47.Text, Double)
+            Dim fat100 As Double = CType(TextBox48.Text, Double)
+            ' Each per-100 value is scaled by NumericUpDown3. For example, 25 per 100 with 200
+            ' gives 50. All three are parsed before any box is written, so one non-numeric input
+            ' leaves every output unchanged.
+            TextBox28.Text = Math.Round(prot100 / 100 * NumericUpDown3.Value, 2)
+            TextBox27.Text = Math.Round(carb100 / 100 * NumericUpDown3.Value, 2)
+            TextBox26.Text = Math.Round(fat100 / 100 * NumericUpDown3.Value, 2)
+            ' The total is built from the rounded gram figures just written to the boxes, not from
+            ' the unrounded values, using 4.1 kcal per gram for protein and carbohydrate and
+            ' fat_kcal for fat. For example, 10 g protein, 20 g carbohydrate and 5 g fat give 41 +
+            ' 82 + 46.5 = 169.5 kcal.
+            Dim tot As Double = CType(TextBox28.Text, Double) * 4.1 + CType(TextBox27.Text, Double) * 4.1 + CType(TextBox26.Text, Double) * fat_kcal
+            TextBox44.Text = Math.Round(tot, 2)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+    End Sub
+    Private Sub updateselectedtrainkcal()
+        Try
+            ' TextBox49 is taken as a rate per 60 units of NumericUpDown4. For example, 480 with
+            ' 45 gives 360.
+            Dim tot As Double = CType(TextBox49.Text, Double) * NumericUpDown4.Value / 60
+            TextBox31.Text = Math.Round(tot, 2)
+        Catch ex As Exception
+            Exit Sub
+        End Try
+    End Sub
+    Private Sub NumericUpDown4_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericUpDown4.ValueChanged
+        updateselectedtrainkcal()
+    End Sub
+    Private Sub TextBox49_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox49.TextChanged
+        TextBox49.Refresh()
+        updateselectedtrainkcal()
+    End Sub
+
+    Private Sub Button39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
+        Dim percentcarb, percentprot, percentfat As Double
+        ' These conversions have no Try. The three percentage boxes must hold numbers before this
+        ' button is used.
+        percentcarb = CType(TextBox12.Text, Double)
+        percentprot = CType(TextBox13.Text, Double)
+        percentfat = CType(TextBox14.Text, Double)
+
+        Dim Form15 As New Form15(percentcarb, percentprot, percentfat)
+        ' Form15 gets this form's connection, adapter, data set, view and currency manager, so it
+        ' works on the same loaded data.
+        Form15.setDBConnection(objConnection, objDataAdapter, objDataSet, objDataView, objCM)
+        Dim result1 As Object = Form15.ShowDialog()
+        Form15.Dispose()
+    End Sub
+
+End Class
