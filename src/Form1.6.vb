@@ -768,4 +768,109 @@ Partial Public Class Form1
 
     End Sub
 
+    ''' <summary>
+    ''' Loads "Select * FROM table" into objDataSet, objDataView (sorted by Namn for Mat) and objCM,
+    ''' as Form15's loader does.
+    ''' </summary>
+    Private Sub OpenConFillDSetCloseCon(ByVal table As String)
+        fillDSet(table, "Select * FROM " & table)
+    End Sub
+
+    ''' <summary>
+    ''' The same with the caller's WHERE clause, e.g. "Namn LIKE 'ost%'".
+    ''' </summary>
+    Private Sub OpenConFillDSetCloseCon(ByVal table As String, ByVal wherearg As String)
+        fillDSet(table, "Select * FROM " & table & " WHERE " & wherearg)
+    End Sub
+
+    Private Sub OpenConFillDistinctDSetCloseCon(ByVal table As String, ByVal column As String)
+        fillDSet(table, "Select DISTINCT " & column & " FROM " & table)
+    End Sub
+
+    ''' <summary>
+    ''' The row count lands in the first cell of objDataSet.Tables(0).
+    ''' </summary>
+    Private Sub OpenConFillCountDSetCloseCon(ByVal table As String)
+        fillDSet(table, "Select COUNT(*) FROM " & table)
+    End Sub
+
+    Private Sub fillDSet(ByVal table As String, ByVal sql As String)
+        objDataView = Nothing
+        objDataSet = New DataSet()
+        Try
+            objConnection.Open()
+        Catch ex As Exception
+            MsgBox("Kunde inte öppna databasen " & table & "! Felmeddelande: '" & ex.Message & "'", MsgBoxStyle.Critical, "Ladda databas")
+            db_unavail = True
+            Exit Sub
+        End Try
+        db_unavail = False
+
+        objDataAdapter = New OleDbDataAdapter(sql, objConnection)
+        Try
+            objDataAdapter.Fill(objDataSet, table)
+        Catch e As Exception
+            MsgBox("Det gick inte att hämta begärd data från databasen.", MsgBoxStyle.Exclamation, "Hämta från databas")
+            db_unavail = True
+            objConnection.Close()
+            Exit Sub
+        End Try
+        objDataView = New DataView(objDataSet.Tables(table))
+        If table = "Mat" Then objDataView.Sort = "Namn"
+        objCM = CType(Me.BindingContext(objDataView), CurrencyManager)
+
+        objConnection.Close()
+    End Sub
+
+    ''' <summary>
+    ''' A new food in Mat, per 100 g; delfromdb removes it again.
+    ''' </summary>
+    Private Sub addtodb(ByVal namn As String, ByVal k As Double, ByVal p As Double, ByVal f As Double)
+        insertdb("INSERT INTO Mat (Namn, Kolhydrater, Protein, Fett) VALUES (?,?,?,?)", namn, k, p, f)
+    End Sub
+
+    ''' <summary>
+    ''' As addtodb4 does for intake, the date's weight replaces any earlier one.
+    ''' </summary>
+    Private Sub addtodb2(ByVal datum As String, ByVal vikt As Double)
+        delfromdb2(datum)
+        insertdb("INSERT INTO Viktdata (Datum,Vikt) VALUES(?,?)", datum, vikt)
+    End Sub
+
+    ''' <summary>
+    ''' A new training form in Motion, with its kcal per hour.
+    ''' </summary>
+    Private Sub addtodb3(ByVal namn As String, ByVal kcal As Double)
+        insertdb("INSERT INTO Motion (Namn,Kcal) VALUES(?,?)", namn, kcal)
+    End Sub
+
+    Private Sub insertdb(ByVal sql As String, ByVal ParamArray values() As Object)
+        If db_unavail = True Then
+            Exit Sub
+        End If
+
+        Dim objCommand As New OleDbCommand()
+        Try
+            objConnection.Open()
+        Catch objException As Exception
+            db_unavail = True
+            Exit Sub
+        End Try
+
+        objCommand.Connection = objConnection
+        objCommand.CommandText = sql
+        objCommand.CommandType = CommandType.Text
+        For Each v As Object In values
+            objCommand.Parameters.AddWithValue("?", v)
+        Next
+
+        Try
+            objCommand.ExecuteNonQuery()
+        Catch objException As OleDbException
+            MsgBox(objException.Message)
+        End Try
+
+        objConnection.Close()
+    End Sub
+
 End Class
