@@ -207,6 +207,43 @@ Partial Public Class Form1
         If overstring.Length > 0 Then MsgBox(overstring, , "Intagsöverskridning")
     End Sub
 
+    Private Sub resettotintag()
+        totintag(nutrient.carbs) = 0
+        totintag(nutrient.protein) = 0
+        totintag(nutrient.fat) = 0
+    End Sub
+
+    ''' <summary>
+    ''' Shows today's intake against the day's limits in the "Dagens intag" group, in the unit that
+    ''' RadioButton6 (kcal), RadioButton7 (gram) or RadioButton8 (%) selects.
+    ''' </summary>
+    Private Sub updateTotalIntag()
+        showintag(totintag(nutrient.carbs), CDbl(TextBox1.Text), carbs_g, 4.1, ProgressBar1, TextBox19, TextBox22)
+        showintag(totintag(nutrient.protein), CDbl(TextBox2.Text), protein_g, 4.1, ProgressBar3, TextBox20, TextBox23)
+        showintag(totintag(nutrient.fat), CDbl(TextBox3.Text), fat_g, fat_kcal, ProgressBar5, TextBox21, TextBox24)
+        updateBarPanel1()
+    End Sub
+
+    Private Sub showintag(ByVal kcal As Double, ByVal limitkcal As Double, ByVal limitg As Double, ByVal kcalperg As Double, ByVal bar As ProgressBar, ByVal used As TextBox, ByVal left As TextBox)
+        Dim share As Double = 0
+        If limitkcal <> 0 Then share = 100 * kcal / limitkcal
+        If RadioButton7.Checked Then
+            used.Text = Math.Round(kcal / kcalperg, 1)
+            left.Text = Math.Round(limitg - kcal / kcalperg, 1)
+        ElseIf RadioButton8.Checked Then
+            used.Text = Math.Round(share, 1)
+            left.Text = Math.Round(100 - share, 1)
+        Else
+            used.Text = Math.Round(kcal, 1)
+            left.Text = Math.Round(limitkcal - kcal, 1)
+        End If
+        bar.Value = Math.Max(bar.Minimum, Math.Min(bar.Maximum, CInt(share)))
+    End Sub
+
+    Private Sub RadioButton6_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton6.CheckedChanged, RadioButton7.CheckedChanged, RadioButton8.CheckedChanged
+        updateTotalIntag()
+    End Sub
+
     Private Sub TextBox46_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox46.TextChanged
         TextBox46.Refresh()
         updateselectedkcal()
