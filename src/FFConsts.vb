@@ -5,6 +5,7 @@ Public Class FFConsts
 
 	'*** GENERELLA ****
 	Public Const apptitle As String = "Formfixaren"
+	Public Const homepage As String = "https://support.example/"
 	''' <summary>
 	''' Both paths resolve against the current working directory, not necessarily the program
 	''' folder.

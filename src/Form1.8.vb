@@ -15,6 +15,28 @@ Partial Public Class Form1
         updatelistview2()
     End Sub
 
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        updatelistview3()
+    End Sub
+
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        Dim namn As String = InputBox("Livsmedlets namn:", "Nytt livsmedel")
+        If namn = "" Then
+            MsgBox("Livsmedlet måste ha ett namn!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Nytt livsmedel")
+            Return
+        End If
+        ' The nutrients are given in grams per 100 g, as in the food list.
+        Dim k As String = InputBox("Kolhydrater (g per 100 g):", "Nytt livsmedel")
+        Dim p As String = InputBox("Protein (g per 100 g):", "Nytt livsmedel")
+        Dim f As String = InputBox("Fett (g per 100 g):", "Nytt livsmedel")
+        If Not (IsNumeric(k) And IsNumeric(p) And IsNumeric(f)) Then
+            MsgBox("Ogiltigt näringsvärde!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Nytt livsmedel")
+            Return
+        End If
+        addtodb(namn, CDbl(k), CDbl(p), CDbl(f))
+        updatelistview3()
+    End Sub
+
     Private Sub ListView2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
@@ -34,12 +56,58 @@ Partial Public Class Form1
         updatekcalIO()
     End Sub
 
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
+        shutdown()
+    End Sub
+
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
+        MsgBox(apptitle & " version " & versionNbr, MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Om programmet")
+    End Sub
+
+    Private Sub MenuItem5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem5.Click
+        System.Diagnostics.Process.Start(homepage)
+    End Sub
+
     Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         loadfromdisk()
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         saveToDisk()
+    End Sub
+
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        adjustintag(1)
+    End Sub
+
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        adjustintag(-1)
+    End Sub
+
+    ''' <summary>
+    ''' Adds (sign 1) or takes away (sign -1) the amount in TextBox18 of the nutrient in ComboBox1;
+    ''' an amount in grams becomes kcal first. Today's Intag row follows, as in Button11_Click.
+    ''' </summary>
+    Private Sub adjustintag(ByVal sign As Integer)
+        Dim mangd As Double = getmangd()
+        Dim n As Integer = getnutrient()
+        If mangd = -1 Or n = -1 Then
+            MsgBox("Ange en mängd i siffror och välj ett näringsämne!", MsgBoxStyle.OkOnly + MsgBoxStyle.Exclamation, "Intagsjustering")
+            Return
+        End If
+        If getmangdunit() = "gram" Then mangd = mangd * getkcal(n)
+        totintag(n) += sign * System.Math.Round(mangd, 2)
+        updateTotalIntag()
+        addtodb4(mydateform(Today.Year, Today.Month, Today.Day), totintag(0) + totintag(1) + totintag(2), totintag(0), totintag(1), totintag(2))
+        updatelistview6()
+    End Sub
+
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        resettotintag()
+        updateTotalIntag()
+        details.Clear()
+        addtodb4(mydateform(Today.Year, Today.Month, Today.Day), 0, 0, 0, 0)
+        updatelistview6()
     End Sub
 
     Private Sub Button21_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button21.Click
@@ -593,6 +661,27 @@ Partial Public Class Form1
                 Button37.Enabled = True
             End If
         End If
+    End Sub
+
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        Dim vikt As String = InputBox("Dagens vikt (kg):", "Ny viktmätning")
+        ' Cancel returns "", which stores nothing.
+        If vikt = "" Then Return
+        If Not IsNumeric(vikt) Then
+            MsgBox("Ogiltig vikt!", MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, "Ny viktmätning")
+            Return
+        End If
+        addtodb2(mydateform(Today.Year, Today.Month, Today.Day), CDbl(vikt))
+        updatelistview1()
+    End Sub
+
+    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        If MsgBox("Är du säker?", MsgBoxStyle.YesNo, "Ta bort viktmätning") = MsgBoxResult.No Then
+            Return
+        End If
+        ' ListView1_SelectedIndexChanged keeps the selected date and weight in these two boxes.
+        delfromdb2(TextBox36.Text, TextBox37.Text)
+        updatelistview1()
     End Sub
 
     Private Sub Button37_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button37.Click
