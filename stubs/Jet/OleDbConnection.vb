@@ -34,7 +34,7 @@ Namespace Global.System.Data.OleDb
             Try
                 Sqlite.Open()
                 If isNew Then
-                    Dim schema As String = IO.Path.Combine(IO.Path.GetDirectoryName(GetType(OleDbConnection).Assembly.Location), "db.sql")
+                    Dim schema As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "db.sql")
                     Using cmd As New SqliteCommand(IO.File.ReadAllText(schema), Sqlite)
                         cmd.ExecuteNonQuery()
                     End Using
