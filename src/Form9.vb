@@ -208,7 +208,7 @@ Public Class Form9
         ' The path is relative to the current working directory. The image index is page - 1, so
         ' pages 1 to 20 use tut0 to tut19. A missing file shows a message on every page that needs
         ' it.
-        Try : PictureBox1.Image = New Bitmap("tutorial\tut" & i & ".jpg") : Catch ex As Exception : _
+        Try : PictureBox1.Image = New Bitmap(IO.Path.Combine("tutorial", "tut" & i & ".jpg")) : Catch ex As Exception : _
         MsgBox("Kunde inte hitta bilderna för kom igång-guiden!", MsgBoxStyle.Exclamation, "Bilder saknas!") : End Try
     End Sub
 
