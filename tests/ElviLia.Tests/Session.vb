@@ -99,7 +99,8 @@ Public Class Session
                 If steps.Count = 0 Then
                     f.DialogResult = DialogResult.Cancel
                 Else
-                    steps.Dequeue()(f)
+                    ' Run after this tick returns, so that a window the answer opens is answered too.
+                    f.BeginInvoke(steps.Dequeue(), f)
                 End If
                 Return
             End If
