@@ -1,0 +1,38 @@
+Public Class ViewTests
+
+    <Fact>
+    Public Sub View_menu_selects_tabs_and_switches_tab_looks_and_tooltips()
+        Using s As New Session()
+            Dim f As Form1 = s.Form
+            Dim shortcuts As New Dictionary(Of MenuItem, TabPage) From {
+                {f.MenuItem10, f.TabPage1}, {f.MenuItem11, f.TabPage3}, {f.MenuItem12, f.TabPage5},
+                {f.MenuItem13, f.TabPage2}, {f.MenuItem14, f.TabPage4}, {f.MenuItem15, f.TabPage8},
+                {f.MenuItem16, f.TabPage6}, {f.MenuItem17, f.TabPage7}, {f.MenuItem18, f.TabPage9}}
+            For Each shortcut As KeyValuePair(Of MenuItem, TabPage) In shortcuts
+                s.Click(shortcut.Key)
+                Assert.Same(shortcut.Value, f.TabControl1.SelectedTab)
+            Next
+
+            ' Icons and text (MenuItem22) at start; text only drops the images.
+            Dim images As ImageList = f.TabControl1.ImageList
+            Dim icon As Integer = f.TabPage3.ImageIndex
+            s.Click(f.MenuItem21)
+            Assert.Null(f.TabControl1.ImageList)
+            Assert.Equal({False, True, False}, {f.MenuItem20.Checked, f.MenuItem21.Checked, f.MenuItem22.Checked})
+            ' Icons alone use the second set, nine further on; twice is still nine.
+            s.Click(f.MenuItem20)
+            s.Click(f.MenuItem20)
+            Assert.Same(images, f.TabControl1.ImageList)
+            Assert.Equal(icon + 9, f.TabPage3.ImageIndex)
+            s.Click(f.MenuItem22)
+            Assert.Equal(icon, f.TabPage3.ImageIndex)
+            Assert.Equal({False, False, True}, {f.MenuItem20.Checked, f.MenuItem21.Checked, f.MenuItem22.Checked})
+
+            Dim tips As Boolean = f.TabControl1.ShowToolTips
+            s.Click(f.MenuItem27)
+            Assert.Equal(Not tips, f.TabControl1.ShowToolTips)
+            Assert.Equal(f.TabControl1.ShowToolTips, f.MenuItem27.Checked)
+        End Using
+    End Sub
+
+End Class
