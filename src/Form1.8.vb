@@ -440,6 +440,9 @@ Partial Public Class Form1
                 ' Only today's running intake mirrors the table. Edits to other dates change the
                 ' history list only.
                 If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
+                    totintag(0) = fat
+                    totintag(1) = protein
+                    totintag(2) = carb
                     updateTotalIntag()
                 End If
             Else
