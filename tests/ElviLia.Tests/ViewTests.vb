@@ -35,4 +35,25 @@ Public Class ViewTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub Intake_chart_shows_the_history_and_switches_nutrient()
+        Using s As New Session()
+            Dim f As Form1 = s.Form
+            f.TabControl1.SelectedTab = f.TabPage4
+            f.TextBox18.Text = "50"
+            f.ComboBox1.Text = "Protein"
+            s.Click(f.Button3)
+            s.Click(f.Button28)
+            Dim chart As Form6 = Application.OpenForms.OfType(Of Form6)().Single()
+            Try
+                Assert.Equal("Intagsdiagram, kcal totalt", chart.Text)
+                chart.ComboBox1.SelectedIndex = 2
+                Assert.Equal("Intagsdiagram, kcal protein", chart.Text)
+                chart.Refresh()
+            Finally
+                chart.Close()
+            End Try
+        End Using
+    End Sub
+
 End Class
