@@ -38,6 +38,8 @@ Public Class ViewTests
     <Fact>
     Public Sub Intake_chart_shows_the_history_and_switches_nutrient()
         Using s As New Session()
+            ' The chart reads its background from the working folder, as the program's own folder does.
+            IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "bg.jpg"), IO.Path.Combine(s.Folder, "bg.jpg"))
             Dim f As Form1 = s.Form
             f.TabControl1.SelectedTab = f.TabPage4
             f.TextBox18.Text = "50"
@@ -45,6 +47,7 @@ Public Class ViewTests
             s.Click(f.Button3)
             s.Click(f.Button28)
             Dim chart As Form6 = Application.OpenForms.OfType(Of Form6)().Single()
+            Assert.DoesNotContain(s.Seen, Function(t) t.Contains("Bakgrundsbild saknas"))
             Try
                 Assert.Equal("Intagsdiagram, kcal totalt", chart.Text)
                 chart.ComboBox1.SelectedIndex = 2
