@@ -171,11 +171,11 @@ Partial Public Class Form1
 
         answer = MsgBox("Är du säker på att du vill radera denna träningsform: " + ControlChars.CrLf + _
                ControlChars.CrLf + TextBox34.Text + ", " + _
-               TextBox31.Text + " kcal/h ?", _
+               TextBox49.Text + " kcal/h ?", _
                MsgBoxStyle.YesNo, "Radera träningsform")
 
         If answer = MsgBoxResult.Yes Then
-            delfromdb3(TextBox34.Text, TextBox31.Text)
+            delfromdb3(TextBox34.Text, TextBox49.Text)
         End If
         updatelistview2()
     End Sub

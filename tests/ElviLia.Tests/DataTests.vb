@@ -99,6 +99,13 @@ Public Class DataTests
                      End Sub)
             s.Click(s.Form.Button18)
             Assert.Equal(shipped.Concat({"Rodd 600"}), Motion(s))
+            ' Deleted at a 30-minute session: asked and matched by its kcal per hour.
+            s.Form.ExtendedDataGrid2.CurrentRowIndex = 6
+            s.Form.NumericUpDown4.Value = 30
+            s.Answer(DialogResult.Yes)
+            s.Click(s.Form.Button19)
+            Assert.Contains("Rodd, 600 kcal/h ?", s.Last)
+            Assert.Equal(shipped, Motion(s))
         End Using
     End Sub
 
