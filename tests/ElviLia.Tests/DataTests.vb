@@ -99,6 +99,14 @@ Public Class DataTests
                      End Sub)
             s.Click(s.Form.Button18)
             Assert.Equal(shipped.Concat({"Rodd 600"}), Motion(s))
+            ' A filter that matches nothing leaves no form to add, delete or time.
+            Dim actions = Function() {s.Form.Button18.Enabled, s.Form.Button19.Enabled, s.Form.Button20.Enabled, s.Form.NumericUpDown4.Enabled}
+            s.Form.CheckBox9.Checked = True
+            s.Form.TextBox41.Text = "zzz"
+            Assert.Equal({False, False, False, False}, actions())
+            s.Form.TextBox41.Text = ""
+            Assert.Equal({True, True, True, True}, actions())
+            s.Form.CheckBox9.Checked = False
             ' Deleted at a 30-minute session: asked and matched by its kcal per hour.
             s.Form.ExtendedDataGrid2.CurrentRowIndex = 6
             s.Form.NumericUpDown4.Value = 30
@@ -178,6 +186,14 @@ Public Class DataTests
             Dim kvarg = Foods(s).Where(Function(r) CStr(r("Namn")) = "Kvarg").Single()
             Assert.Equal(8, Foods(s).Count)
             Assert.Equal({3.5, 11.0, 0.2}, {CDbl(kvarg("Kolhydrater")), CDbl(kvarg("Protein")), CDbl(kvarg("Fett"))})
+            ' A filter that matches nothing leaves no food to add, delete or weigh.
+            Dim actions = Function() {s.Form.Button10.Enabled, s.Form.Button11.Enabled, s.Form.Button12.Enabled, s.Form.NumericUpDown3.Enabled}
+            s.Form.CheckBox8.Checked = True
+            s.Form.TextBox40.Text = "zzz"
+            Assert.Empty(Foods(s))
+            Assert.Equal({False, False, False, False}, actions())
+            s.Form.TextBox40.Text = ""
+            Assert.Equal({True, True, True, True}, actions())
         End Using
     End Sub
 
