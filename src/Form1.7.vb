@@ -553,18 +553,18 @@ Partial Public Class Form1
 
             dims = CInt(objStreamReader.ReadLine)
             cols = CInt(objStreamReader.ReadLine)
+            details.Clear()
             For j = 0 To dims - 1
                 Dim strings(cols - 1) As String
                 For i = 0 To cols - 1
                     strings(i) = objStreamReader.ReadLine()
                 Next
-                ' Rows are added to whatever details already holds, so loading twice in one
-                ' session leaves each row in the list twice.
                 details.Add(strings)
             Next
 
             dims = CInt(objStreamReader.ReadLine)
             cols = CInt(objStreamReader.ReadLine)
+            details2.Clear()
             For j = 0 To dims - 1
                 Dim strings(cols - 1) As String
                 For i = 0 To cols - 1
@@ -582,6 +582,7 @@ Partial Public Class Form1
         updateTotalIntag()
         ' The training value read from the file is applied only after every other field is loaded
         ' and the reader is closed.
+        training_kcal = 0
         updatetraining(d)
 
         ' Only the day of the month is stored. A file saved on the 5th and loaded on the 5th of a

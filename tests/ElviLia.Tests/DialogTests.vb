@@ -12,7 +12,7 @@ Public Class DialogTests
     Private Shared ReadOnly PerGram As Double() = {4.1, 4.1, 9.3}
 
     ' Adds grams of the food in the row to today's intake, choosing the meal in Form14.
-    Private Shared Sub Eat(ByVal s As Session, ByVal row As Integer, ByVal grams As Integer, Optional ByVal meal As String = Nothing)
+    Friend Shared Sub Eat(ByVal s As Session, ByVal row As Integer, ByVal grams As Integer, Optional ByVal meal As String = Nothing)
         s.Form.TabControl1.SelectedTab = s.Form.TabPage6
         s.Click(s.Form.Button9)
         s.Form.ExtendedDataGrid1.CurrentRowIndex = row

@@ -41,11 +41,40 @@ Public Class StartTests
             s.Form.NumericUpDown2.Value = 0.25D
             s.Form.TextBox11.Text = "2000"
             s.Form.CheckBox7.Checked = True
+            ' Today's training by its row and minutes.
+            Dim train = Sub(row As Integer, minutes As Integer)
+                            s.Form.TabControl1.SelectedTab = s.Form.TabPage7
+                            s.Click(s.Form.Button17)
+                            s.Form.ExtendedDataGrid2.CurrentRowIndex = row
+                            s.Form.NumericUpDown4.Value = minutes
+                            s.Answer(DialogResult.OK)
+                            s.Answer(DialogResult.No)
+                            s.Click(s.Form.Button20)
+                        End Sub
+            ' The rows listed in a detail dialog.
+            Dim details = Function(page As TabPage, b As Button)
+                              Dim count As Integer = -1
+                              s.Form.TabControl1.SelectedTab = page
+                              s.Answer(Sub(f)
+                                           count = Session.Controls(Of ListView)(f).Single().Items.Count
+                                           f.DialogResult = DialogResult.Cancel
+                                       End Sub)
+                              s.Click(b)
+                              Return count
+                          End Function
+            train(0, 30)
+            DialogTests.Eat(s, 0, 100)
             s.Click(s.Form.MenuItem7)
             Assert.Contains("Inställningarna sparades.", s.Last)
             s.Form.TextBox9.Text = "160"
+            train(3, 60)
+            DialogTests.Eat(s, 1, 100)
+            s.Form.TabControl1.SelectedTab = s.Form.TabPage1
             s.Click(s.Form.Button8)
             Assert.Equal("170", s.Form.TextBox9.Text)
+            ' Loading gives back the saved training and detail rows, not the day's since then.
+            Assert.Equal(CStr(450 * 30 / 60), s.Form.TextBox35.Text)
+            Assert.Equal({1, 1}, {details(s.Form.TabPage4, s.Form.Button42), details(s.Form.TabPage8, s.Form.Button43)})
             saved = File.ReadAllText(DataFile(s))
         End Using
         Using s As New Session(settings:=saved, atStart:=DialogResult.Yes)
