@@ -24,6 +24,17 @@ Public Class DialogTests
         s.Click(s.Form.Button11)
     End Sub
 
+    ' Adds minutes of the training form in the row to today's training, with no diary entry.
+    Friend Shared Sub Train(ByVal s As Session, ByVal row As Integer, ByVal minutes As Integer)
+        s.Form.TabControl1.SelectedTab = s.Form.TabPage7
+        s.Click(s.Form.Button17)
+        s.Form.ExtendedDataGrid2.CurrentRowIndex = row
+        s.Form.NumericUpDown4.Value = minutes
+        s.Answer(DialogResult.OK)
+        s.Answer(DialogResult.No)
+        s.Click(s.Form.Button20)
+    End Sub
+
     ' kcal of each nutrient in grams of a food, rounded as when it is added.
     Private Shared Function Kcal(ByVal food As Double(), ByVal grams As Double) As Double()
         Return {0, 1, 2}.Select(Function(i) Math.Round(Math.Round(food(i) * grams / 100, 2) * PerGram(i), 2)).ToArray()
@@ -235,15 +246,8 @@ Public Class DialogTests
     <Fact>
     Public Sub Activity_removed_in_Form12_lowers_todays_training()
         Using s As New Session()
-            s.Form.TabControl1.SelectedTab = s.Form.TabPage7
-            s.Click(s.Form.Button17)
-            For Each a In {New With {.Row = 2, .Min = 30}, New With {.Row = 3, .Min = 60}}
-                s.Form.ExtendedDataGrid2.CurrentRowIndex = a.Row
-                s.Form.NumericUpDown4.Value = a.Min
-                s.Answer(DialogResult.OK)
-                s.Answer(DialogResult.No)
-                s.Click(s.Form.Button20)
-            Next
+            Train(s, 2, 30)
+            Train(s, 3, 60)
             Assert.Contains("Dagboksinlägg", s.Last)
             Assert.Equal(CStr(700 * 30 / 60 + 280), s.Form.TextBox35.Text)
             s.Answer(Sub(f) RemoveRow(CType(f, Form12).ListView1, "Löpning", CType(f, Form12).Button1, CType(f, Form12).Button2))

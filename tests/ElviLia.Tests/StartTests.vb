@@ -41,16 +41,6 @@ Public Class StartTests
             s.Form.NumericUpDown2.Value = 0.25D
             s.Form.TextBox11.Text = "2000"
             s.Form.CheckBox7.Checked = True
-            ' Today's training by its row and minutes.
-            Dim train = Sub(row As Integer, minutes As Integer)
-                            s.Form.TabControl1.SelectedTab = s.Form.TabPage7
-                            s.Click(s.Form.Button17)
-                            s.Form.ExtendedDataGrid2.CurrentRowIndex = row
-                            s.Form.NumericUpDown4.Value = minutes
-                            s.Answer(DialogResult.OK)
-                            s.Answer(DialogResult.No)
-                            s.Click(s.Form.Button20)
-                        End Sub
             ' The rows listed in a detail dialog.
             Dim details = Function(page As TabPage, b As Button)
                               Dim count As Integer = -1
@@ -62,12 +52,12 @@ Public Class StartTests
                               s.Click(b)
                               Return count
                           End Function
-            train(0, 30)
+            DialogTests.Train(s, 0, 30)
             DialogTests.Eat(s, 0, 100)
             s.Click(s.Form.MenuItem7)
             Assert.Contains("Inställningarna sparades.", s.Last)
             s.Form.TextBox9.Text = "160"
-            train(3, 60)
+            DialogTests.Train(s, 3, 60)
             DialogTests.Eat(s, 1, 100)
             s.Form.TabControl1.SelectedTab = s.Form.TabPage1
             s.Click(s.Form.Button8)
