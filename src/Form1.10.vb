@@ -124,7 +124,7 @@ Partial Public Class Form1
             mydur = timespent
         End If
 
-        If RecDialog11 <> DialogResult.Abort Then
+        If RecDialog11 = DialogResult.OK Then
             'add entry
             addtodb6(diarydate, mydur, myPlace, diaryentryname, myReason)
             updatelistview4()

@@ -387,7 +387,7 @@ Partial Public Class Form1
         End If
         ' RadioButton1 chooses between storing the entered kcal for the date and deleting that
         ' date's row. The in-memory total changes only when the date is today.
-        If answer <> DialogResult.Abort Then
+        If answer = DialogResult.OK Then
 
             If form.RadioButton1.Checked Then
                 addtodb5(datefrom, kcalfromform)
@@ -433,7 +433,7 @@ Partial Public Class Form1
             total = fat + protein + carb
             datefrom = mydateform(year, month, day)
         End If
-        If answer <> DialogResult.Abort Then
+        If answer = DialogResult.OK Then
 
             If form.RadioButton1.Checked Then
                 addtodb4(datefrom, total, fat, protein, carb)

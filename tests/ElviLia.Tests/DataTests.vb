@@ -77,10 +77,12 @@ Public Class DataTests
             s.Answer(DialogResult.Yes)
             s.Click(s.Form.Button25)
             Assert.Equal({d & " | 07:05 | Simning | 2 | Morgon"}, Rows(s.Form.ListView4))
-            ' Avbryt in the dialog adds nothing.
-            s.Answer(DialogResult.Abort)
-            s.Click(s.Form.Button24)
-            Assert.Equal(1, s.Form.ListView4.Items.Count)
+            ' Avbryt in the dialog, or closing its window (Cancel), adds nothing.
+            For Each r In {DialogResult.Abort, DialogResult.Cancel}
+                s.Answer(r)
+                s.Click(s.Form.Button24)
+                Assert.Equal(1, s.Form.ListView4.Items.Count)
+            Next
         End Using
     End Sub
 

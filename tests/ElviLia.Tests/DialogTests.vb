@@ -131,6 +131,9 @@ Public Class DialogTests
             Assert.Null(Row(s.Form.ListView5, today))
             adjust("900", #1/15/2020#, True, Function(d) d.Button2)
             Assert.Equal("200", Row(s.Form.ListView5, "2020-01-15"))
+            ' Closing the window (Cancel) writes no row.
+            s.Click(s.Form.Button27)
+            Assert.Equal(1, s.Form.ListView5.Items.Count)
         End Using
     End Sub
 
@@ -165,6 +168,9 @@ Public Class DialogTests
             Assert.Null(Row(s.Form.ListView6, today))
             Assert.NotNull(Row(s.Form.ListView6, "2020-01-15"))
             Assert.Equal("0;0;0", totals())
+            ' Closing the window (Cancel) writes no row.
+            s.Click(s.Form.Button22)
+            Assert.Equal(1, s.Form.ListView6.Items.Count)
         End Using
     End Sub
 
