@@ -605,6 +605,8 @@ Partial Public Class Form1
         ' The meal dialog is shown before the update is tried, so the user picks a meal even when
         ' the update then fails.
         Dim prefix As String = getmealprefix()
+        ' A failed add leaves the running sums as they were.
+        Dim before As Double() = CType(totintag.Clone(), Double())
 
         Try
             ' totintag keeps running sums for as long as the form lives. Each added dish adds its
@@ -625,6 +627,7 @@ Partial Public Class Form1
             updatelistview6()
         Catch objException As Exception
             MsgBox("Whupps.. Det gick inte att uppdatera ditt intag.", 16, "Intagsjustering")
+            totintag = before
             success = False
         End Try
 
@@ -635,9 +638,9 @@ Partial Public Class Form1
         End If
 
 
-        ' This runs whether or not the intake update succeeded. The label is the meal in brackets
-        ' followed by the dish name, and an empty meal choice gives "[]" before the name.
-        adddetail("[" & prefix & "]" & TextBox25.Text, NumericUpDown3.Value, CDbl(TextBox28.Text), CDbl(TextBox27.Text), CDbl(TextBox26.Text))
+        ' Only an added dish is listed. The label is the meal in brackets followed by the dish
+        ' name, and an empty meal choice gives "[]" before the name.
+        If success = True Then adddetail("[" & prefix & "]" & TextBox25.Text, NumericUpDown3.Value, CDbl(TextBox28.Text), CDbl(TextBox27.Text), CDbl(TextBox26.Text))
     End Sub
 
     Private Sub TextBox25_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox25.TextChanged

@@ -200,6 +200,18 @@ Public Class DialogTests
             Dim k = Kcal(Havregryn, 100)
             Eat(s, 1, 100)
             Assert.Equal(Figures(Function(i) k(i), Function(i) lim(i) - k(i)), Shown(s))
+            ' A food whose fat is missing (its boxes empty) is refused and leaves nothing of itself
+            ' in the day's sums.
+            s.Form.ExtendedDataGrid1.CurrentRowIndex = 0
+            s.Form.TextBox48.Text = ""
+            s.Form.TextBox26.Text = ""
+            s.Answer(DialogResult.OK)
+            s.Answer(DialogResult.OK)
+            s.Click(s.Form.Button11)
+            Assert.Contains("Det gick inte att uppdatera ditt intag.", s.Last)
+            Eat(s, 0, 100)
+            k = {0, 1, 2}.Select(Function(i) k(i) + Kcal(Banan, 100)(i)).ToArray()
+            Assert.Equal(Figures(Function(i) k(i), Function(i) lim(i) - k(i)), Shown(s))
             s.Form.RadioButton7.Checked = True
             Assert.Equal(Figures(Function(i) k(i) / PerGram(i), Function(i) (lim(i) - k(i)) / PerGram(i)), Shown(s))
             s.Form.RadioButton8.Checked = True
