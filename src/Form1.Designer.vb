@@ -588,7 +588,7 @@ Partial Public Class Form1
         'MenuItem2
         '
         Me.MenuItem2.Index = 3
-        Me.MenuItem2.Shortcut = System.Windows.Forms.Shortcut.CtrlX
+        Me.MenuItem2.Shortcut = System.Windows.Forms.Shortcut.AltF4
         Me.MenuItem2.Text = "&Avsluta"
         '
         'MenuItem9

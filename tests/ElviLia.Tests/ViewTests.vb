@@ -32,6 +32,10 @@ Public Class ViewTests
             s.Click(f.MenuItem27)
             Assert.Equal(Not tips, f.TabControl1.ShowToolTips)
             Assert.Equal(f.TabControl1.ShowToolTips, f.MenuItem27.Checked)
+
+            ' The menus leave cut, copy and paste to the text box being edited.
+            Dim items = f.Menu.MenuItems.Cast(Of MenuItem)().SelectMany(Function(m) m.MenuItems.Cast(Of MenuItem)())
+            Assert.DoesNotContain(items, Function(m) {Shortcut.CtrlX, Shortcut.CtrlC, Shortcut.CtrlV}.Contains(m.Shortcut))
         End Using
     End Sub
 
