@@ -298,9 +298,10 @@ Partial Public Class Form1
         Dim ETAspan As TimeSpan = MonthCalendar1.SelectionStart.Subtract(Date.Today)
         ETAnew = ETAspan.TotalDays
 
-        ' A past date gives a negative span and is ignored. Setting the day spinner raises its
-        ' ValueChanged, which re-syncs the calendar and the kcal plan.
-        If ETAnew >= 0 Then
+        ' A past date gives a negative span and is ignored, as is a date past the day spinner's
+        ' Maximum. Setting the day spinner raises its ValueChanged, which re-syncs the calendar and
+        ' the kcal plan.
+        If ETAnew >= 0 And ETAnew <= NumericUpDown1.Maximum Then
             ETA = ETAnew
             NumericUpDown1.Value = ETAnew
         End If
@@ -463,7 +464,7 @@ Partial Public Class Form1
 
     Private Sub updatekcalIO()
 
-        If TextBox11.Text = "" Then Exit Sub
+        If Not IsNumeric(TextBox11.Text) Then Exit Sub
 
         Dim value As Double
         If CDbl(TextBox17.Text) < 0 Then

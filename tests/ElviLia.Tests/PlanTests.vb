@@ -32,6 +32,10 @@ Public Class PlanTests
             Application.DoEvents()
             Assert.Equal(50D, s.Form.NumericUpDown1.Value)
             Assert.Equal(5 / 50 * 7, CDbl(s.Form.NumericUpDown2.Value), 6)
+            ' A date past the day spinner's 9999 days leaves the plan as it was.
+            s.Form.MonthCalendar1.SetDate(Today.AddDays(10000))
+            Application.DoEvents()
+            Assert.Equal(50D, s.Form.NumericUpDown1.Value)
         End Using
     End Sub
 
@@ -60,6 +64,9 @@ Public Class PlanTests
         Using s As New Session()
             Plan(s, "180", "80", "75")
             s.Form.NumericUpDown1.Value = 70
+            Dim burn = s.Form.TextBox30.Text
+            s.Form.TextBox11.Text = "25x"
+            Assert.Equal(burn, s.Form.TextBox30.Text)
             ' 20 kg in one day is 140 kg a week, past the rate spinner's maximum.
             s.Form.TextBox16.Text = "60"
             s.Form.NumericUpDown1.Value = 1
