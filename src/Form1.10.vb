@@ -297,11 +297,15 @@ Partial Public Class Form1
 
     Private Sub Button39_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button39.Click
         Dim percentcarb, percentprot, percentfat As Double
-        ' These conversions have no Try. The three percentage boxes must hold numbers before this
-        ' button is used.
-        percentcarb = CType(TextBox12.Text, Double)
-        percentprot = CType(TextBox13.Text, Double)
-        percentfat = CType(TextBox14.Text, Double)
+        ' A percentage box left empty or not a number is reported, and the dialog does not open.
+        Try
+            percentcarb = CType(TextBox12.Text, Double)
+            percentprot = CType(TextBox13.Text, Double)
+            percentfat = CType(TextBox14.Text, Double)
+        Catch ex As Exception
+            MsgBox("Energiprocenten för ett enskilt näringsämne måste vara mellan 0 och 100!", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Ogiltig E%")
+            Exit Sub
+        End Try
 
         Dim Form15 As New Form15(percentcarb, percentprot, percentfat)
         ' Form15 gets this form's connection, adapter, data set, view and currency manager, so it

@@ -154,6 +154,14 @@ Public Class PlanTests
             s.Form.TextBox12.Text = "150"
             Assert.Contains("mellan 0 och 100", s.Last)
             Assert.Equal(0.35 * 2500 / 4.1, Num(s.Form.TextBox4), 6)
+            ' Favourite meals take the split as their goal: an empty share is refused there too.
+            s.Form.TextBox12.Text = ""
+            s.Form.TabControl1.SelectedTab = s.Form.TabPage6
+            s.Click(s.Form.Button9)
+            s.Click(s.Form.Button39)
+            Assert.Contains("Ogiltig E%", s.Last)
+            Assert.Empty(Application.OpenForms.OfType(Of Form15)())
+            s.Form.TabControl1.SelectedTab = s.Form.TabPage2
             s.Form.TextBox12.Text = "20"
             s.Form.TabControl1.SelectedTab = s.Form.TabPage3
             Application.DoEvents()
