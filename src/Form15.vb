@@ -826,7 +826,8 @@ Public Class Form15
             Me.Button1.Enabled = True
             Me.Button8.Enabled = True
             If Me.ListBox1.SelectedItems.Count > 0 Then
-                Me.Button3.Enabled = True
+                ' Adding also needs a foodstuff that the filter lists, as in updateDataGrid.
+                Me.Button3.Enabled = Me.ExtendedDataGrid1.CurrentRowIndex >= 0
                 Me.Button2.Enabled = True
                 Me.Button10.Enabled = True
             Else

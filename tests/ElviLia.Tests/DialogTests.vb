@@ -281,6 +281,7 @@ Public Class DialogTests
     Public Sub Favourite_meal_shows_its_sums_and_is_saved_as_a_food()
         Using s As New Session()
             Dim sums As String = Nothing
+            Dim addable As Boolean = True
             s.Form.TabControl1.SelectedTab = s.Form.TabPage6
             s.Click(s.Form.Button9)
             s.Answer(Sub(f)
@@ -291,6 +292,11 @@ Public Class DialogTests
                              d.NumericUpDown1.Value = part.Grams
                              d.Button3.PerformClick()
                          Next
+                         ' A filter that matches no food leaves nothing to add to the chosen meal.
+                         d.TextBox1.Text = "zzz"
+                         d.ListBox1.SelectedIndex = -1
+                         d.ListBox1.SelectedIndex = 0
+                         addable = d.Button3.Enabled
                          d.Button9.PerformClick()
                          d.Button5.PerformClick()
                      End Sub)
@@ -300,6 +306,7 @@ Public Class DialogTests
                          f.DialogResult = DialogResult.Cancel
                      End Sub)
             s.Click(s.Form.Button39)
+            Assert.False(addable)
             Dim g = {0, 1, 2}.Select(Function(i) Math.Round(Havregryn(i) * 0.6, 2) + Math.Round({4.8, 3.4, 3}(i) * 2, 2)).ToArray()
             Dim kc = {0, 1, 2}.Select(Function(i) Math.Round(g(i) * PerGram(i), 2)).ToArray()
             Dim share = Function(i As Integer) Math.Round(100 * kc(i) / kc.Sum(), 1)
