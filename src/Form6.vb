@@ -81,9 +81,10 @@ Public Class Form6
         ' A negative goal leaves goalw as it was.
         If goal >= 0 Then
             ' With the goal hidden, goalw is parked at ymin so the range is not stretched to
-            ' include the goal. When shown, the goal widens the range so its line stays inside the
-            ' frame.
+            ' include the goal, and the goal of this series is kept in oldgoal for when it is shown
+            ' again. When shown, the goal widens the range so its line stays inside the frame.
             If CheckBox4.Checked = False Then
+                oldgoal = goal
                 goalw = ymin
             Else
                 goalw = goal

@@ -56,6 +56,14 @@ Public Class ViewTests
                 Assert.Equal("Intagsdiagram, kcal totalt", chart.Text)
                 chart.ComboBox1.SelectedIndex = 2
                 Assert.Equal("Intagsdiagram, kcal protein", chart.Text)
+                ' A goal hidden while the nutrient changes comes back as the new nutrient's goal.
+                Dim goal = Function() CDbl(GetType(Form6).GetField("goalw", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(chart))
+                Dim protein = goal()
+                chart.ComboBox1.SelectedIndex = 0
+                chart.CheckBox4.Checked = False
+                chart.ComboBox1.SelectedIndex = 2
+                chart.CheckBox4.Checked = True
+                Assert.Equal(protein, goal())
                 chart.Refresh()
             Finally
                 chart.Close()
