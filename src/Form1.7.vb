@@ -417,7 +417,7 @@ Partial Public Class Form1
 
         Try
             objStreamWriter = File.CreateText(settingsfile)
-            objStreamWriter.WriteLine(Today.Day)
+            objStreamWriter.WriteLine(Today.ToString("yyyyMMdd"))
 
             objStreamWriter.WriteLine(totintag(0))
             objStreamWriter.WriteLine(totintag(1))
@@ -471,6 +471,7 @@ Partial Public Class Form1
             Next
         Catch ex As Exception
             MsgBox("Det gick inte att spara dina inställningar!", MsgBoxStyle.Critical, "Spara inställningar")
+            If objStreamWriter IsNot Nothing Then objStreamWriter.Close()
             Exit Sub
         End Try
 
@@ -575,6 +576,7 @@ Partial Public Class Form1
 
         Catch ex As Exception
             MsgBox("Det gick inte att ladda dina inställningar!", MsgBoxStyle.Critical, "Ladda inställningar")
+            If objStreamReader IsNot Nothing Then objStreamReader.Close()
             Exit Sub
         End Try
 
@@ -585,9 +587,8 @@ Partial Public Class Form1
         training_kcal = 0
         updatetraining(d)
 
-        ' Only the day of the month is stored. A file saved on the 5th and loaded on the 5th of a
-        ' later month counts as the same day, and no reset is offered.
-        If day <> Today.Day Then
+        ' The date is stored as yyyyMMdd, so a file from any earlier day offers the reset.
+        If day <> CInt(Today.ToString("yyyyMMdd")) Then
             If MsgBox("Det har blivit en ny dag. Vill du nollställa dina värden för dagens intag och träning (rekommenderas)?", MsgBoxStyle.YesNo, "Nollställning av dagsdata") = MsgBoxResult.Yes Then
                 resettotintag()
                 updateTotalIntag()

@@ -101,7 +101,7 @@ Public Class StartTests
             s.Click(s.Form.MenuItem6)
             Assert.Equal(count, s.Seen.Count)
             Assert.Equal({"100", "200", "300"}, {s.Form.TextBox19.Text, s.Form.TextBox20.Text, s.Form.TextBox21.Text})
-            lines(0) = CStr(Today.AddDays(-1).Day)
+            lines(0) = Today.AddDays(-1).ToString("yyyyMMdd")
             File.WriteAllLines(DataFile(s), lines)
             s.Answer(DialogResult.No)
             s.Click(s.Form.Button8)
