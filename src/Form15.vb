@@ -856,7 +856,7 @@ Public Class Form15
         Dim frm As New Form13() 'Progresshöjande
         frm.Text = "Uppdaterar livsmedel..."
         getfoodtocopy()
-        If db_unavail Then Exit Sub
+        If db_unavail Then frm.Dispose() : Exit Sub
         Dim k, p, f, mangd As Double
         Dim fav As String
         frm.ProgressBar1.Maximum = objDataSet.Tables(0).Rows.Count

@@ -262,6 +262,8 @@ Public Class Form6
 
 
         Me.SizeGripStyle = SizeGripStyle.Show
+        fttxt.Dispose()
+        sf.Dispose()
 
     End Sub
 
