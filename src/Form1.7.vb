@@ -587,7 +587,7 @@ Partial Public Class Form1
         training_kcal = 0
         updatetraining(d)
 
-        ' The date is stored as yyyyMMdd, so a file from any earlier day offers the reset.
+        ' The date is stored as yyyyMMdd, so a file from any other day offers the reset.
         If day <> CInt(Today.ToString("yyyyMMdd")) Then
             If MsgBox("Det har blivit en ny dag. Vill du nollställa dina värden för dagens intag och träning (rekommenderas)?", MsgBoxStyle.YesNo, "Nollställning av dagsdata") = MsgBoxResult.Yes Then
                 resettotintag()
