@@ -252,14 +252,14 @@ Partial Public Class Form1
   End Sub
 
   Private Sub ExtendedDataGrid1_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ExtendedDataGrid1.MouseDown
-    ' A right click deselects the current row.
-    If e.Button = MouseButtons.Right Then
+    ' A right click deselects the current row, if the list has one.
+    If e.Button = MouseButtons.Right AndAlso ExtendedDataGrid1.CurrentRowIndex >= 0 Then
       ExtendedDataGrid1.UnSelect(ExtendedDataGrid1.CurrentRowIndex)
     End If
   End Sub
 
   Private Sub ExtendedDataGrid2_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ExtendedDataGrid2.MouseDown
-    If e.Button = MouseButtons.Right Then
+    If e.Button = MouseButtons.Right AndAlso ExtendedDataGrid2.CurrentRowIndex >= 0 Then
       ExtendedDataGrid2.UnSelect(ExtendedDataGrid2.CurrentRowIndex)
     End If
   End Sub

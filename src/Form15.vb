@@ -199,7 +199,7 @@ Public Class Form15
 
     Private Sub ExtendedDataGrid1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ExtendedDataGrid1.MouseDown
         'Unselect any row if the user right clicks in the datagrid
-        If (e.Button = MouseButtons.Right) Then
+        If (e.Button = MouseButtons.Right) AndAlso Me.ExtendedDataGrid1.CurrentRowIndex >= 0 Then
             Me.ExtendedDataGrid1.UnSelect(Me.ExtendedDataGrid1.CurrentRowIndex)
         End If
     End Sub

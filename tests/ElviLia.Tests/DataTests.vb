@@ -106,6 +106,7 @@ Public Class DataTests
             s.Form.CheckBox9.Checked = True
             s.Form.TextBox41.Text = "zzz"
             Assert.Equal({False, False, False, False}, actions())
+            s.RightClick(s.Form.ExtendedDataGrid2)
             s.Form.TextBox41.Text = ""
             Assert.Equal({True, True, True, True}, actions())
             s.Form.CheckBox9.Checked = False
@@ -178,6 +179,8 @@ Public Class DataTests
     Public Sub Food_list_shows_the_shipped_foods_and_a_new_one()
         Using s As New Session()
             s.Form.TabControl1.SelectedTab = s.Form.TabPage6
+            ' A right-click on the list before it is shown selects nothing and keeps the program open.
+            s.RightClick(s.Form.ExtendedDataGrid1)
             s.Click(s.Form.Button9)
             Assert.Equal({"Banan", "Havregryn", "Kycklingfilé", "Mjölk 3%", "Potatis, kokt", "Ris, kokt", "Ägg"}, Foods(s).Select(Function(r) CStr(r("Namn"))))
             s.Type("Kvarg")
@@ -194,6 +197,7 @@ Public Class DataTests
             s.Form.TextBox40.Text = "zzz"
             Assert.Empty(Foods(s))
             Assert.Equal({False, False, False, False}, actions())
+            s.RightClick(s.Form.ExtendedDataGrid1)
             s.Form.TextBox40.Text = ""
             Assert.Equal({True, True, True, True}, actions())
         End Using

@@ -282,6 +282,7 @@ Public Class DialogTests
         Using s As New Session()
             Dim sums As String = Nothing
             Dim addable As Boolean = True
+            Dim rightClick As Exception = Nothing
             s.Form.TabControl1.SelectedTab = s.Form.TabPage6
             s.Click(s.Form.Button9)
             s.Answer(Sub(f)
@@ -297,6 +298,11 @@ Public Class DialogTests
                          d.ListBox1.SelectedIndex = -1
                          d.ListBox1.SelectedIndex = 0
                          addable = d.Button3.Enabled
+                         Try
+                             s.RightClick(d.ExtendedDataGrid1)
+                         Catch ex As Exception
+                             rightClick = ex
+                         End Try
                          d.Button9.PerformClick()
                          d.Button5.PerformClick()
                      End Sub)
@@ -307,6 +313,7 @@ Public Class DialogTests
                      End Sub)
             s.Click(s.Form.Button39)
             Assert.False(addable)
+            Assert.Null(rightClick)
             Dim g = {0, 1, 2}.Select(Function(i) Math.Round(Havregryn(i) * 0.6, 2) + Math.Round({4.8, 3.4, 3}(i) * 2, 2)).ToArray()
             Dim kc = {0, 1, 2}.Select(Function(i) Math.Round(g(i) * PerGram(i), 2)).ToArray()
             Dim share = Function(i As Integer) Math.Round(100 * kc(i) / kc.Sum(), 1)

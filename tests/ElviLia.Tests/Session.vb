@@ -65,6 +65,11 @@ Public Class Session
         Pump()
     End Sub
 
+    ''' <summary>Presses the right mouse button over the control, as a user's right-click does.</summary>
+    Public Sub RightClick(ByVal c As Control)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(c, {New MouseEventArgs(MouseButtons.Right, 1, 10, 10, 0)})
+    End Sub
+
     Public Sub Pump()
         Dim until As Date = Now.AddSeconds(10)
         Do
