@@ -1,6 +1,6 @@
 Imports System.Data.OleDb
 Imports Microsoft.Win32
-Imports Leadit.Tools.ExtendedGrid
+Imports Leadit.ExtendedDataGrid
 Imports System.Drawing.Printing
 
 Partial Public Class Form1
