@@ -279,17 +279,17 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
-        Dim length As Integer
+        Dim i As Integer
         ' When the list is empty these are zero-length arrays, so the chart gets no points. CDbl
         ' throws if a value column holds non-numeric text.
         Dim xarr(ListView1.Items.Count - 1) As String
         Dim yarr(ListView1.Items.Count - 1) As Double
 
-        For length = 0 To ListView1.Items.Count - 1
-            yarr(length) = CDbl(ListView1.Items(length).SubItems(1).Text)
+        For i = 0 To ListView1.Items.Count - 1
+            yarr(i) = CDbl(ListView1.Items(i).SubItems(1).Text)
         Next
-        For length = 0 To ListView1.Items.Count - 1
-            xarr(length) = ListView1.Items(length).SubItems(0).Text
+        For i = 0 To ListView1.Items.Count - 1
+            xarr(i) = ListView1.Items(i).SubItems(0).Text
         Next
         showdiagram("Viktdiagram", xarr, yarr)
     End Sub
@@ -414,7 +414,7 @@ Partial Public Class Form1
         form.setkcal(totintag)
         Dim answer As Object
         Dim datefrom As String
-        Dim total, fat, protein, carb As Double
+        Dim total, carb, protein, fat As Double
         Dim day, month, year As Integer
         form.NumericUpDown2.Value = CDec(Today.Year.ToString())
         form.NumericUpDown3.Value = CDec(Today.Month.ToString())
@@ -425,24 +425,24 @@ Partial Public Class Form1
             year = CInt(form.NumericUpDown2.Value)
             month = CInt(form.NumericUpDown3.Value)
             day = CInt(form.NumericUpDown4.Value)
-            fat = CDbl(form.TextBox1.Text)
+            carb = CDbl(form.TextBox1.Text)
             protein = CDbl(form.TextBox2.Text)
-            carb = CDbl(form.TextBox3.Text)
+            fat = CDbl(form.TextBox3.Text)
             ' The day's total is the sum of the three entered values, for example 600 + 400 + 1000
             ' = 2000.
-            total = fat + protein + carb
+            total = carb + protein + fat
             datefrom = mydateform(year, month, day)
         End If
         If answer = DialogResult.OK Then
 
             If form.RadioButton1.Checked Then
-                addtodb4(datefrom, total, fat, protein, carb)
+                addtodb4(datefrom, total, carb, protein, fat)
                 ' Only today's running intake mirrors the table. Edits to other dates change the
                 ' history list only.
                 If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
-                    totintag(0) = fat
+                    totintag(0) = carb
                     totintag(1) = protein
-                    totintag(2) = carb
+                    totintag(2) = fat
                     updateTotalIntag()
                 End If
             Else
@@ -459,29 +459,29 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Button29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button29.Click
-        Dim length As Integer
+        Dim i As Integer
         Dim xarr(ListView5.Items.Count - 1) As String
         Dim yarr(ListView5.Items.Count - 1) As Double
 
-        For length = 0 To ListView5.Items.Count - 1
-            yarr(length) = CDbl(ListView5.Items(length).SubItems(1).Text)
+        For i = 0 To ListView5.Items.Count - 1
+            yarr(i) = CDbl(ListView5.Items(i).SubItems(1).Text)
         Next
-        For length = 0 To ListView5.Items.Count - 1
-            xarr(length) = ListView5.Items(length).SubItems(0).Text
+        For i = 0 To ListView5.Items.Count - 1
+            xarr(i) = ListView5.Items(i).SubItems(0).Text
         Next
         showdiagram("Träningsdiagram", xarr, yarr)
     End Sub
 
     Private Sub Button28_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button28.Click
-        Dim length As Integer
+        Dim i As Integer
         Dim xarr(ListView6.Items.Count - 1) As String
         Dim yarr(ListView6.Items.Count - 1) As Double
 
-        For length = 0 To ListView6.Items.Count - 1
-            yarr(length) = CDbl(ListView6.Items(length).SubItems(1).Text)
+        For i = 0 To ListView6.Items.Count - 1
+            yarr(i) = CDbl(ListView6.Items(i).SubItems(1).Text)
         Next
-        For length = 0 To ListView6.Items.Count - 1
-            xarr(length) = ListView6.Items(length).SubItems(0).Text
+        For i = 0 To ListView6.Items.Count - 1
+            xarr(i) = ListView6.Items(i).SubItems(0).Text
         Next
         showdiagram("Intagsdiagram, kcal totalt", xarr, yarr)
     End Sub

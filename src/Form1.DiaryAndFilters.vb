@@ -48,7 +48,7 @@ Partial Public Class Form1
   End Sub
 
   Private Sub ListView4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView4.SelectedIndexChanged
-    ' The count is shown only briefly. It is cleared or overwritten with the total kcal below.
+    ' The count is shown only briefly. It is cleared or overwritten with the entry's comment below.
     TextBox29.Text = ListView4.SelectedIndices.Count
     If ListView4.SelectedIndices.Count = 0 Then
       TextBox29.Text = ""
@@ -62,12 +62,12 @@ Partial Public Class Form1
     ' The delete button stays enabled only while an entry is selected.
     Button25.Enabled = True
     Try
-      ' Column order in ListView4 is date, time, activity, duration, total kcal.
+      ' Column order in ListView4 is date, time, activity, value, comment.
       TextBox38.Text = ListView4.SelectedItems.Item(0).SubItems(0).Text  'Datum
       TextBox39.Text = ListView4.SelectedItems.Item(0).SubItems(1).Text  'Klocka
-      TextBox29.Text = ListView4.SelectedItems.Item(0).SubItems(4).Text  'Total kcal
+      TextBox29.Text = ListView4.SelectedItems.Item(0).SubItems(4).Text  'Kommentar
       TextBox42.Text = ListView4.SelectedItems.Item(0).SubItems(2).Text  'Aktivitet
-      TextBox43.Text = ListView4.SelectedItems.Item(0).SubItems(3).Text  'Varaktighet
+      TextBox43.Text = ListView4.SelectedItems.Item(0).SubItems(3).Text  'Värde
     Catch ex As Exception
       MsgBox(ex.Message)
     End Try
@@ -218,17 +218,17 @@ Partial Public Class Form1
 
   Private Sub Button41_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button41.Click
     Dim i As Integer
-    ' Labels are the entry dates from column 0, and values are the durations from column 3. All of
-    ' them must be numeric, or CDbl throws.
+    ' Labels are the entry dates from column 0, and values are the entries' values from column 3,
+    ' which must be numeric, or CDbl throws.
     Dim labels(ListView4.Items.Count - 1) As String
-    Dim valu(ListView4.Items.Count - 1) As Double
+    Dim values(ListView4.Items.Count - 1) As Double
     For i = 0 To ListView4.Items.Count - 1
-      valu(i) = CDbl(ListView4.Items(i).SubItems(3).Text)
+      values(i) = CDbl(ListView4.Items(i).SubItems(3).Text)
     Next
     For i = 0 To ListView4.Items.Count - 1
       labels(i) = ListView4.Items(i).SubItems(0).Text
     Next
-    showdiagram("Dagboksdiagram, " & ComboBox2.Text, labels, valu)
+    showdiagram("Dagboksdiagram, " & ComboBox2.Text, labels, values)
   End Sub
 
   Private Sub CheckBox10_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox10.CheckedChanged

@@ -77,16 +77,16 @@ Partial Public Class Form1
     End Sub
 
     Private Sub makediaryentry(ByVal newactivity As String)
-        Dim i, j, k, l, m As Integer
-        Dim myReason, myPlace, diaryentryname, diarydate As String
-        Dim RecDialog11 As Object
+        Dim i, year, month, day, hour, minute As Integer
+        Dim comment, actname, actval, diarydate As String
+        Dim answer As Object
 
         If False And (getNbrOfEntries("Dagbok") >= historylimit) Then
             MsgBox("Den här versionen av Formfixaren tillåter bara " & historylimit & " inlägg i dagboken.", MsgBoxStyle.OKOnly + MsgBoxStyle.Exclamation, "Versionsbegränsning")
             Exit Sub
         End If
 
-        Dim mydur As TimeSpan
+        Dim tid As TimeSpan
         Dim Form10 As New Form10
 
         Button25.Enabled = False
@@ -99,34 +99,30 @@ Partial Public Class Form1
         Form10.NumericUpDown1.Value = Now.Hour.ToString
         Form10.NumericUpDown5.Value = Now.Minute.ToString
         ' The dialog offers the same choices as ComboBox2.
-        For l = 0 To ComboBox2.Items.Count - 1
-            Form10.ComboBox1.Items.Add(ComboBox2.Items(l))
+        For i = 0 To ComboBox2.Items.Count - 1
+            Form10.ComboBox1.Items.Add(ComboBox2.Items(i))
         Next
         ' An empty activity leaves the dialog's combo text as it is.
         If newactivity.Length > 0 Then Form10.ComboBox1.Text = newactivity
-        RecDialog11 = Form10.ShowDialog(Me)
-        If RecDialog11 = DialogResult.OK Then
-            m = Convert.ToInt32(Form10.NumericUpDown2.Value)
-            k = Convert.ToInt32(Form10.NumericUpDown3.Value)
-            i = Convert.ToInt32(Form10.NumericUpDown4.Value)
-            j = Convert.ToInt32(Form10.NumericUpDown1.Value)
-            l = Convert.ToInt32(Form10.NumericUpDown5.Value)
-            myReason = Form10.TextBox1.Text
-            myPlace = Form10.ComboBox1.Text
-            diaryentryname = Form10.NumericUpDown6.Value
+        answer = Form10.ShowDialog(Me)
+        If answer = DialogResult.OK Then
+            year = Convert.ToInt32(Form10.NumericUpDown2.Value)
+            month = Convert.ToInt32(Form10.NumericUpDown3.Value)
+            day = Convert.ToInt32(Form10.NumericUpDown4.Value)
+            hour = Convert.ToInt32(Form10.NumericUpDown1.Value)
+            minute = Convert.ToInt32(Form10.NumericUpDown5.Value)
+            comment = Form10.TextBox1.Text
+            actname = Form10.ComboBox1.Text
+            actval = Form10.NumericUpDown6.Value
 
-            diarydate = mydateform(m, k, i)
-            If j < 10 Then j = "0" & j
-            If l < 10 Then l = "0" & l
+            diarydate = mydateform(year, month, day)
             ' The hour and minute chosen become a TimeSpan. For example, 14 and 5 give 14:05:00.
-            Dim timespent As TimeSpan = New System.TimeSpan(j, l, 0)
-
-            mydur = timespent
+            tid = New System.TimeSpan(hour, minute, 0)
         End If
 
-        If RecDialog11 = DialogResult.OK Then
+        If answer = DialogResult.OK Then
             'add entry
-            addtodb6(diarydate, mydur, myPlace, diaryentryname, myReason)
+            addtodb6(diarydate, tid, actname, actval, comment)
             updatelistview4()
             getactivitiesfromdb()
         End If
@@ -258,14 +254,14 @@ Partial Public Class Form1
     End Sub
     Private Sub updateselectedkcal()
         Try
-            Dim prot100 As Double = CType(TextBox46.Text, Double)
-            Dim carb100 As Double = CType(TextBox47.Text, Double)
+            Dim carb100 As Double = CType(TextBox46.Text, Double)
+            Dim prot100 As Double = CType(TextBox47.Text, Double)
             Dim fat100 As Double = CType(TextBox48.Text, Double)
             ' Each per-100 value is scaled by NumericUpDown3. For example, 25 per 100 with 200
             ' gives 50. All three are parsed before any box is written, so one non-numeric input
             ' leaves every output unchanged.
-            TextBox28.Text = Math.Round(prot100 / 100 * NumericUpDown3.Value, 2)
-            TextBox27.Text = Math.Round(carb100 / 100 * NumericUpDown3.Value, 2)
+            TextBox28.Text = Math.Round(carb100 / 100 * NumericUpDown3.Value, 2)
+            TextBox27.Text = Math.Round(prot100 / 100 * NumericUpDown3.Value, 2)
             TextBox26.Text = Math.Round(fat100 / 100 * NumericUpDown3.Value, 2)
             ' The total is built from the rounded gram figures just written to the boxes, not from
             ' the unrounded values, using 4.1 kcal per gram for protein and carbohydrate and

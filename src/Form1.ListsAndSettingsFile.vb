@@ -328,14 +328,14 @@ Partial Public Class Form1
     Private Sub updateBarPanel1()
         Try
             ' Sum of the three daily intake totals in totintag.
-            Dim kcal_max_in As Double = totintag(0) + totintag(1) + totintag(2)
+            Dim kcal_in As Double = totintag(0) + totintag(1) + totintag(2)
             ' A non-numeric TextBox10 throws here. The exception is swallowed and the status bar
             ' keeps its old text.
-            Dim kcal_uttag As Double = CDbl(TextBox10.Text)
+            Dim kcal_max_in As Double = CDbl(TextBox10.Text)
 
-            Dim kcal_total As Double = CDbl(kcal_uttag - kcal_max_in)
+            Dim kcal_total As Double = CDbl(kcal_max_in - kcal_in)
 
-            setbarpanel(0, " Fas: " & phase & "   Kcal in (mat): " & kcal_max_in & "/" & kcal_uttag & "   Kcal ut (träning): " & TextBox35.Text & "/" & TextBox32.Text)
+            setbarpanel(0, " Fas: " & phase & "   Kcal in (mat): " & kcal_in & "/" & kcal_max_in & "   Kcal ut (träning): " & TextBox35.Text & "/" & TextBox32.Text)
         Catch ex As Exception
         End Try
     End Sub

@@ -281,11 +281,11 @@ Partial Public Class Form1
             ' Converts kcal back to a trackbar step, rounded: 2600 gives step 10. Setting Value in
             ' code does not raise Scroll, so this does not loop into setkcalnorm. A value below
             ' Minimum leaves the trackbar unchanged.
-            Dim goodnound As Object = CInt(kcal_norm / 250)
-            If TrackBar1.Minimum <= goodnound And TrackBar1.Maximum >= goodnound Then
-                TrackBar1.Value = goodnound
+            Dim trackstep As Integer = CInt(kcal_norm / 250)
+            If TrackBar1.Minimum <= trackstep And TrackBar1.Maximum >= trackstep Then
+                TrackBar1.Value = trackstep
             End If
-            If goodnound > TrackBar1.Maximum Then TrackBar1.Value = TrackBar1.Maximum
+            If trackstep > TrackBar1.Maximum Then TrackBar1.Value = TrackBar1.Maximum
 
             updateTotalIntag()
         End If

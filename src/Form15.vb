@@ -497,7 +497,7 @@ Public Class Form15
         OpenConFillDSetCloseCon("Favoriter", "Favorit = ?", fav)
         If db_unavail Then Exit Sub
         Dim lstitm As ListViewItem
-        Dim kcal, k_sum, p_sum, f_sum, mangd_sum As Double
+        Dim kcal, rowkcal, mangd_sum As Double
         kcal = 0
         mangd_sum = 0
         For Each row As DataRow In objDataSet.Tables(0).Rows
@@ -509,9 +509,9 @@ Public Class Form15
             If row.Item("F") IsNot DBNull.Value Then lstitm.SubItems.Add(CStr(row("F")))
             ' Kcal = K * 4.1 + P * 4.1 + F * 9.3. Example: K 10, P 5, F 2 gives 41 + 20.5 + 18.6 =
             ' 80.1.
-            k_sum = CType(row.Item("K"), Double) * 4.1 + CType(row.Item("P"), Double) * 4.1 + CType(row.Item("F"), Double) * 9.3
-            kcal += k_sum
-            lstitm.SubItems.Add(CStr(Math.Round(k_sum, 2))) 'Kcal
+            rowkcal = CType(row.Item("K"), Double) * 4.1 + CType(row.Item("P"), Double) * 4.1 + CType(row.Item("F"), Double) * 9.3
+            kcal += rowkcal
+            lstitm.SubItems.Add(CStr(Math.Round(rowkcal, 2))) 'Kcal
             ' The "Ingenting" placeholder still adds 0 to the sums but is never listed, so an
             ' empty meal shows an empty list.
             If Not lstitm.SubItems(0).Text = "Ingenting" Then

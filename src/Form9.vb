@@ -130,11 +130,10 @@ Public Class Form9
                 ' spread over the weeks, on top of weight * 24. For example, 60 to 65 kg over 70
                 ' days gives 5000 / 10 = 500, so 1440 + 500 = 1940 kcal.
                 Dim energy As Double = 1000 * (gweight - weight)
-                ' perday holds the number of weeks, not a per-day figure.
-                Dim perday As Double = days / 7
+                Dim weeks As Double = days / 7
                 ' Guards against dividing by zero when days is 0.
-                If perday = 0 Then perday = 1
-                NumericUpDown1.Value = Math.Round(CType(weight * 24 + energy / perday, Decimal), 1)
+                If weeks = 0 Then weeks = 1
+                NumericUpDown1.Value = Math.Round(CType(weight * 24 + energy / weeks, Decimal), 1)
             End If
             Label3.Text = "kcal" : Label3.Visible = True
 
