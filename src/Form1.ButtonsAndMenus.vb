@@ -371,9 +371,9 @@ Partial Public Class Form1
         Dim kcalfromform As Integer
         Dim day, month, year As Integer
         form.TextBox1.Text = TextBox35.Text
-        form.NumericUpDown2.Value = CDec(Today.Year.ToString())
-        form.NumericUpDown3.Value = CDec(Today.Month.ToString())
-        form.NumericUpDown4.Value = CDec(Today.Day.ToString())
+        form.NumericUpDown2.Value = Today.Year
+        form.NumericUpDown3.Value = Today.Month
+        form.NumericUpDown4.Value = Today.Day
         answer = form.ShowDialog(Me)
 
         If answer = DialogResult.OK Then
@@ -391,12 +391,12 @@ Partial Public Class Form1
 
             If form.RadioButton1.Checked Then
                 addtodb5(datefrom, kcalfromform)
-                If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
+                If datefrom = mydateform(Today.Year, Today.Month, Today.Day) Then
                     training_kcal = kcalfromform
                 End If
             Else
                 delfromdb5(datefrom)
-                If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
+                If datefrom = mydateform(Today.Year, Today.Month, Today.Day) Then
                     training_kcal = 0
                     details2.Clear()
                 End If
@@ -416,9 +416,9 @@ Partial Public Class Form1
         Dim datefrom As String
         Dim total, carb, protein, fat As Double
         Dim day, month, year As Integer
-        form.NumericUpDown2.Value = CDec(Today.Year.ToString())
-        form.NumericUpDown3.Value = CDec(Today.Month.ToString())
-        form.NumericUpDown4.Value = CDec(Today.Day.ToString())
+        form.NumericUpDown2.Value = Today.Year
+        form.NumericUpDown3.Value = Today.Month
+        form.NumericUpDown4.Value = Today.Day
         answer = form.ShowDialog(Me)
 
         If answer = DialogResult.OK Then
@@ -439,7 +439,7 @@ Partial Public Class Form1
                 addtodb4(datefrom, total, carb, protein, fat)
                 ' Only today's running intake mirrors the table. Edits to other dates change the
                 ' history list only.
-                If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
+                If datefrom = mydateform(Today.Year, Today.Month, Today.Day) Then
                     totintag(0) = carb
                     totintag(1) = protein
                     totintag(2) = fat
@@ -447,7 +447,7 @@ Partial Public Class Form1
                 End If
             Else
                 delfromdb4(datefrom)
-                If datefrom = mydateform(Today.Year.ToString(), Today.Month.ToString(), Today.Day.ToString()) Then
+                If datefrom = mydateform(Today.Year, Today.Month, Today.Day) Then
                     resettotintag()
                     updateTotalIntag()
                     details.Clear()
@@ -581,8 +581,7 @@ Partial Public Class Form1
     Private Sub taketour()
         Dim form As Form9 = New Form9
         form.WindowState = FormWindowState.Normal
-        Dim answer As Object
-        answer = form.ShowDialog(Me)
+        form.ShowDialog(Me)
         ' The tour values are copied back whatever the dialog returned, so closing the tour early
         ' still overwrites these fields.
         TextBox9.Text = CStr(form.length)
@@ -717,14 +716,13 @@ Partial Public Class Form1
     ''' phase change could cascade through several handlers.
     ''' </summary>
     Private Sub CheckBox4_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox4.CheckedChanged
-        Dim state As Boolean = True
         If notamper Then
             Return
         End If
         ' CheckBox4 excludes CheckBox1 and CheckBox2. When it is cleared, the phase falls back to
         ' plain DIET only if neither of the others is checked. Otherwise that box's phase is kept
         ' and only the custom energy fields are locked again.
-        If CheckBox4.Checked = state Then
+        If CheckBox4.Checked = True Then
             CheckBox1.Checked = False
             CheckBox2.Checked = False
             setphase("ANPASSAD DIET")

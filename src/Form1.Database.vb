@@ -597,7 +597,7 @@ Partial Public Class Form1
     End Function
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
-        Dim success As Object = True
+        Dim success As Boolean = True
         Dim totkcal As Double
 
         updateselectedkcal()
@@ -693,8 +693,7 @@ Partial Public Class Form1
             ds = "0" & ds
         End If
 
-        Dim res = CStr(y & "/" & ms & "/" & ds)
-        Return res
+        Return y & "/" & ms & "/" & ds
     End Function
 
     Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click

@@ -111,7 +111,7 @@ Partial Public Class Form1
   Private Sub Button42_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button42.Click
 
     Dim f11 As New Form11(details)
-    Dim resp = f11.ShowDialog()
+    f11.ShowDialog()
     ' The totals are written back only if at least one of delk, delp or delf is non-zero, so
     ' closing the dialog without changes leaves the database untouched.
     If Not ((f11.delk = 0) And (f11.delp = 0) And (f11.delf = 0)) Then
@@ -131,7 +131,7 @@ Partial Public Class Form1
 
   Private Sub Button43_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button43.Click
     Dim f12 As New Form12(details2)
-    Dim resp = f12.ShowDialog()
+    f12.ShowDialog()
     If f12.delkcal <> 0 Then
       ' The removed kcal are passed as a negative amount, so updatetraining lowers training_kcal
       ' before today's value is saved.
@@ -444,37 +444,36 @@ Partial Public Class Form1
   End Sub
 
   ''' <summary>
-  ''' Each range runs from January 1 of the current year to today. The string values are converted
-  ''' implicitly to Decimal.
+  ''' Each range runs from January 1 of the current year to today.
   ''' </summary>
   Private Sub setfilterDates()
-    NumericUpDown11.Value = Today.Year.ToString()
+    NumericUpDown11.Value = Today.Year
     NumericUpDown10.Value = 1
     NumericUpDown9.Value = 1
-    NumericUpDown8.Value = Today.Year.ToString()
-    NumericUpDown7.Value = Today.Month.ToString()
-    NumericUpDown6.Value = Today.Day.ToString()
+    NumericUpDown8.Value = Today.Year
+    NumericUpDown7.Value = Today.Month
+    NumericUpDown6.Value = Today.Day
 
-    NumericUpDown17.Value = Today.Year.ToString()
+    NumericUpDown17.Value = Today.Year
     NumericUpDown16.Value = 1
     NumericUpDown15.Value = 1
-    NumericUpDown14.Value = Today.Year.ToString()
-    NumericUpDown13.Value = Today.Month.ToString()
-    NumericUpDown12.Value = Today.Day.ToString()
+    NumericUpDown14.Value = Today.Year
+    NumericUpDown13.Value = Today.Month
+    NumericUpDown12.Value = Today.Day
 
-    NumericUpDown23.Value = Today.Year.ToString()
+    NumericUpDown23.Value = Today.Year
     NumericUpDown22.Value = 1
     NumericUpDown21.Value = 1
-    NumericUpDown20.Value = Today.Year.ToString()
-    NumericUpDown19.Value = Today.Month.ToString()
-    NumericUpDown18.Value = Today.Day.ToString()
+    NumericUpDown20.Value = Today.Year
+    NumericUpDown19.Value = Today.Month
+    NumericUpDown18.Value = Today.Day
 
-    NumericUpDown29.Value = Today.Year.ToString()
+    NumericUpDown29.Value = Today.Year
     NumericUpDown28.Value = 1
     NumericUpDown27.Value = 1
-    NumericUpDown26.Value = Today.Year.ToString()
-    NumericUpDown25.Value = Today.Month.ToString()
-    NumericUpDown24.Value = Today.Day.ToString()
+    NumericUpDown26.Value = Today.Year
+    NumericUpDown25.Value = Today.Month
+    NumericUpDown24.Value = Today.Day
   End Sub
 
 

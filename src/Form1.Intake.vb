@@ -93,11 +93,11 @@ Partial Public Class Form1
         ' NumericUpDown.Value throws if the date or time falls outside the control's Minimum or
         ' Maximum. Form10's ranges must therefore admit the current year, month, day, hour and
         ' minute.
-        Form10.NumericUpDown2.Value = Today.Year.ToString
-        Form10.NumericUpDown3.Value = Today.Month.ToString
-        Form10.NumericUpDown4.Value = Today.Day.ToString
-        Form10.NumericUpDown1.Value = Now.Hour.ToString
-        Form10.NumericUpDown5.Value = Now.Minute.ToString
+        Form10.NumericUpDown2.Value = Today.Year
+        Form10.NumericUpDown3.Value = Today.Month
+        Form10.NumericUpDown4.Value = Today.Day
+        Form10.NumericUpDown1.Value = Now.Hour
+        Form10.NumericUpDown5.Value = Now.Minute
         ' The dialog offers the same choices as ComboBox2.
         For i = 0 To ComboBox2.Items.Count - 1
             Form10.ComboBox1.Items.Add(ComboBox2.Items(i))
@@ -307,7 +307,7 @@ Partial Public Class Form1
         ' Form15 gets this form's connection, adapter, data set, view and currency manager, so it
         ' works on the same loaded data.
         Form15.setDBConnection(objConnection, objDataAdapter, objDataSet, objDataView, objCM)
-        Dim result1 As Object = Form15.ShowDialog()
+        Form15.ShowDialog()
         Form15.Dispose()
     End Sub
 

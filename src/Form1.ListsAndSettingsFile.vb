@@ -333,8 +333,6 @@ Partial Public Class Form1
             ' keeps its old text.
             Dim kcal_max_in As Double = CDbl(TextBox10.Text)
 
-            Dim kcal_total As Double = CDbl(kcal_max_in - kcal_in)
-
             setbarpanel(0, " Fas: " & phase & "   Kcal in (mat): " & kcal_in & "/" & kcal_max_in & "   Kcal ut (träning): " & TextBox35.Text & "/" & TextBox32.Text)
         Catch ex As Exception
         End Try

@@ -166,7 +166,7 @@ Partial Public Class Form1
             weight = CDbl(TextBox8.Text)
             height2 = height1 * height1
             If height2 <> 0 Then
-                BMI = CDbl(CStr(weight / height2))
+                BMI = weight / height2
             Else : BMI = 0
             End If
             TextBox7.Text = Math.Round(BMI, 2)
@@ -178,7 +178,7 @@ Partial Public Class Form1
             height2 = height1 * height1
             If height2 <> 0 Then
                 ' Uses newweight, which TextBox16's handler sets before calling this.
-                targetBMI = CDbl(CStr(newweight / height2))
+                targetBMI = newweight / height2
                 TextBox15.Text = Math.Round(newweight / height2, 2)
             Else
                 targetBMI = 0

@@ -281,8 +281,6 @@ Partial Public Class Form1
 
         Dim myForm13 As Form13 = New Form13()
 
-        Dim value As Integer = 0
-
         ' Set Maximum before assigning Value, because a Value outside Minimum..Maximum throws. The
         ' bar advances through the five steps 1 to 5 below, so adding a step means raising
         ' Maximum.

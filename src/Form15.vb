@@ -451,11 +451,7 @@ Public Class Form15
         ' Reads the names that loadfavoritesnames just filled, so nothing may reload objDataSet
         ' between these two steps.
         For Each row As DataRow In objDataSet.Tables(0).Rows
-            With row
-                Dim favor As String
-                favor = CStr(row.Item(0))
-                ListBox1.Items.Add(favor)
-            End With
+            ListBox1.Items.Add(CStr(row.Item(0)))
         Next
         setfavoritesbuttonstates()
         updateFavContentsList()
@@ -980,7 +976,6 @@ Public Class Form15
     Private Sub deleteFromFoodDB(ByVal name As String)
 
         Dim dbcomm_str As String
-        Dim emptyDB As Boolean = False
         Try
             objConnection.Open()
         Catch ex As Exception

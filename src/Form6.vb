@@ -114,7 +114,7 @@ Public Class Form6
     End Function
     Private Function findmin(ByVal arr() As Double) As Double
         Dim min As Double = Double.MaxValue
-        Dim count
+        Dim count As Integer
         For count = 0 To arr.Length - 1
             If arr(count) < min Then min = arr(count)
         Next
@@ -183,10 +183,6 @@ Public Class Form6
             g.DrawString(Math.Round((ymax + (ymax + ymin) / 2) / 2, 2), fttxt, Brushes.Black, a - 20, b + (y - b) / 4 - 8)
             g.DrawString(Math.Round((ymin + (ymax + ymin) / 2) / 2, 2), fttxt, Brushes.Black, a - 20, b + (y - b) * 3 / 4 - 8)
         End If
-
-        Dim steps As Integer
-        steps = w - a
-        Dim pointsize = steps / (txtheight * 2)
 
         Dim pointsarraycoordinates() As Single
         Dim pointsarray() As Single
