@@ -612,8 +612,8 @@ Partial Public Class Form1
             ' totintag keeps running sums for as long as the form lives. Each added dish adds its
             ' converted kcal, and the whole sums, not only this dish, are then written as today's
             ' Intag row.
-            totintag(0) += System.Math.Round(CDbl(TextBox28.Text) * 4.1, 2)
-            totintag(1) += System.Math.Round(CDbl(TextBox27.Text) * 4.1, 2)
+            totintag(0) += System.Math.Round(CDbl(TextBox28.Text) * carb_kcal, 2)
+            totintag(1) += System.Math.Round(CDbl(TextBox27.Text) * prot_kcal, 2)
             ' Fat uses fat_kcal (9.3) where the other two use 4.1. For example, 2.5 in TextBox26
             ' adds 23.25, and 10 in TextBox28 adds 41 to totintag(0).
             totintag(2) += System.Math.Round(CDbl(TextBox26.Text) * fat_kcal, 2)
@@ -626,7 +626,7 @@ Partial Public Class Form1
 
             updatelistview6()
         Catch objException As Exception
-            MsgBox("Whupps.. Det gick inte att uppdatera ditt intag.", 16, "Intagsjustering")
+            MsgBox("Whupps.. Det gick inte att uppdatera ditt intag.", MsgBoxStyle.Critical, "Intagsjustering")
             totintag = before
             success = False
         End Try
@@ -634,7 +634,7 @@ Partial Public Class Form1
         If success = True Then
             updateTotalIntag()
 
-            MsgBox("Lade till " & NumericUpDown3.Value & " gram (" & TextBox44.Text & " kcal) '" & TextBox25.Text & "' till dagens intag.", 64, "Intagsjustering")
+            MsgBox("Lade till " & NumericUpDown3.Value & " gram (" & TextBox44.Text & " kcal) '" & TextBox25.Text & "' till dagens intag.", MsgBoxStyle.Information, "Intagsjustering")
         End If
 
 

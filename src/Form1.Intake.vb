@@ -9,7 +9,6 @@ Partial Public Class Form1
 
     Private phase As String
     Private Const historylimit As Integer = 999
-    Private Const fat_kcal As Double = 9.3
     Private objDataView As DataView
     Private objCM As CurrencyManager
 
@@ -214,8 +213,8 @@ Partial Public Class Form1
     ''' RadioButton6 (kcal), RadioButton7 (gram) or RadioButton8 (%) selects.
     ''' </summary>
     Private Sub updateTotalIntag()
-        showintag(totintag(nutrient.carbs), CDbl(TextBox1.Text), carbs_g, 4.1, ProgressBar1, TextBox19, TextBox22)
-        showintag(totintag(nutrient.protein), CDbl(TextBox2.Text), protein_g, 4.1, ProgressBar3, TextBox20, TextBox23)
+        showintag(totintag(nutrient.carbs), CDbl(TextBox1.Text), carbs_g, carb_kcal, ProgressBar1, TextBox19, TextBox22)
+        showintag(totintag(nutrient.protein), CDbl(TextBox2.Text), protein_g, prot_kcal, ProgressBar3, TextBox20, TextBox23)
         showintag(totintag(nutrient.fat), CDbl(TextBox3.Text), fat_g, fat_kcal, ProgressBar5, TextBox21, TextBox24)
         updateBarPanel1()
     End Sub
@@ -264,10 +263,9 @@ Partial Public Class Form1
             TextBox27.Text = Math.Round(prot100 / 100 * NumericUpDown3.Value, 2)
             TextBox26.Text = Math.Round(fat100 / 100 * NumericUpDown3.Value, 2)
             ' The total is built from the rounded gram figures just written to the boxes, not from
-            ' the unrounded values, using 4.1 kcal per gram for protein and carbohydrate and
-            ' fat_kcal for fat. For example, 10 g protein, 20 g carbohydrate and 5 g fat give 41 +
-            ' 82 + 46.5 = 169.5 kcal.
-            Dim tot As Double = CType(TextBox28.Text, Double) * 4.1 + CType(TextBox27.Text, Double) * 4.1 + CType(TextBox26.Text, Double) * fat_kcal
+            ' the unrounded values, using carb_kcal, prot_kcal and fat_kcal per gram. For example,
+            ' 10 g carbohydrate, 20 g protein and 5 g fat give 41 + 82 + 46.5 = 169.5 kcal.
+            Dim tot As Double = CType(TextBox28.Text, Double) * carb_kcal + CType(TextBox27.Text, Double) * prot_kcal + CType(TextBox26.Text, Double) * fat_kcal
             TextBox44.Text = Math.Round(tot, 2)
         Catch ex As Exception
             Exit Sub

@@ -61,10 +61,11 @@ Partial Public Class Form1
     Private Sub setnutrients(ByVal s As String)
         If s = "NORMAL" Then
             setkcallimit(kcal_norm)
-            ' Energy fractions become grams: protein and carbs at 4.1 kcal/g, fat at fat_kcal.
+            ' Energy fractions become grams: carbs at carb_kcal, protein at prot_kcal and fat at
+            ' fat_kcal.
             ' Example: at 2500 kcal, 30 % protein is 0.3 * 2500 / 4.1 ≈ 183 g.
-            protein_g = 0.3 * kcal_limit / 4.1
-            carbs_g = 0.5 * kcal_limit / 4.1
+            protein_g = 0.3 * kcal_limit / prot_kcal
+            carbs_g = 0.5 * kcal_limit / carb_kcal
             fat_g = 0.2 * kcal_limit / fat_kcal
             ' TextBox12, 13 and 14 hold the carb, protein and fat percentages, in that order.
             ' Every preset sums to 100.
@@ -73,32 +74,32 @@ Partial Public Class Form1
             TextBox14.Text = "20"
         ElseIf s = "BULK" Then
             setkcallimit(kcal_norm)
-            protein_g = 0.3 * kcal_limit / 4.1
-            carbs_g = 0.4 * kcal_limit / 4.1
+            protein_g = 0.3 * kcal_limit / prot_kcal
+            carbs_g = 0.4 * kcal_limit / carb_kcal
             fat_g = 0.3 * kcal_limit / fat_kcal
             TextBox12.Text = "40"
             TextBox13.Text = "30"
             TextBox14.Text = "30"
         ElseIf s = "DIET" Then
             setkcallimit(kcal_norm)
-            protein_g = 0.4 * kcal_limit / 4.1
-            carbs_g = 0.35 * kcal_limit / 4.1
+            protein_g = 0.4 * kcal_limit / prot_kcal
+            carbs_g = 0.35 * kcal_limit / carb_kcal
             fat_g = 0.25 * kcal_limit / fat_kcal
             TextBox12.Text = "35"
             TextBox13.Text = "40"
             TextBox14.Text = "25"
         ElseIf s = "LÅGKOLHYDRATSDIET" Then
             setkcallimit(kcal_norm)
-            protein_g = 0.6 * kcal_limit / 4.1
-            carbs_g = 0.1 * kcal_limit / 4.1
+            protein_g = 0.6 * kcal_limit / prot_kcal
+            carbs_g = 0.1 * kcal_limit / carb_kcal
             fat_g = 0.3 * kcal_limit / fat_kcal
             TextBox12.Text = "10"
             TextBox13.Text = "60"
             TextBox14.Text = "30"
         ElseIf s = "KETODIET" Then
             setkcallimit(kcal_norm)
-            protein_g = 0.3 * kcal_limit / 4.1
-            carbs_g = 0 * kcal_limit / 4.1
+            protein_g = 0.3 * kcal_limit / prot_kcal
+            carbs_g = 0 * kcal_limit / carb_kcal
             fat_g = 0.7 * kcal_limit / fat_kcal
             TextBox12.Text = "0"
             TextBox13.Text = "30"
@@ -116,8 +117,8 @@ Partial Public Class Form1
             Catch ex As Exception
                 Exit Sub
             End Try
-            protein_g = pE * kcal_limit / 4.1
-            carbs_g = cE * kcal_limit / 4.1
+            protein_g = pE * kcal_limit / prot_kcal
+            carbs_g = cE * kcal_limit / carb_kcal
             fat_g = fE * kcal_limit / fat_kcal
         End If
 
@@ -126,11 +127,11 @@ Partial Public Class Form1
         TextBox5.Text = protein_g
         TextBox6.Text = fat_g
 
-        TextBox1.Text = carbs_g * 4.1
-        TextBox2.Text = protein_g * 4.1
+        TextBox1.Text = carbs_g * carb_kcal
+        TextBox2.Text = protein_g * prot_kcal
         TextBox3.Text = fat_g * fat_kcal
         ' Total energy. It equals kcal_limit whenever the three percentages sum to 100.
-        TextBox10.Text = carbs_g * 4.1 + protein_g * 4.1 + fat_g * fat_kcal
+        TextBox10.Text = carbs_g * carb_kcal + protein_g * prot_kcal + fat_g * fat_kcal
     End Sub
     Private Sub setkcalnorm(ByVal i As Integer)
         kcal_norm = i

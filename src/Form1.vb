@@ -331,7 +331,7 @@ Partial Public Class Form1
         ' The connection is only created here, not opened. The relative path ".\db.mdb" resolves
         ' against the process's current working directory, which is not necessarily the
         ' executable's folder.
-        objConnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=.\db.mdb;")
+        objConnection = New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dbsrc & ";")
 
         myForm13.ProgressBar1.Value = 4
 

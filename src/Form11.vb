@@ -43,8 +43,8 @@ Public Class Form11
             Dim deta As String() = CType(lvi.Tag, String())
             ' Same conversion and rounding as Form1.Button11_Click used when adding, so the
             ' subtraction cancels the addition exactly.
-            delk += System.Math.Round(CDbl(deta(2)) * 4.1, 2)
-            delp += System.Math.Round(CDbl(deta(3)) * 4.1, 2)
+            delk += System.Math.Round(CDbl(deta(2)) * carb_kcal, 2)
+            delp += System.Math.Round(CDbl(deta(3)) * prot_kcal, 2)
             delf += System.Math.Round(CDbl(deta(4)) * fat_kcal, 2)
             details.Remove(deta)
             ListView1.Items.Remove(lvi)

@@ -11,7 +11,6 @@ Public Class Form15
     Private objDataView As DataView
     Private objCM As CurrencyManager
     Private db_unavail As Boolean
-    Private Const dbsrc As String = ".\db.mdb"
     Private dataConnectionOK As Boolean = False
     Private kegoal As Double
     Private pegoal As Double
@@ -503,9 +502,9 @@ Public Class Form15
             If row.Item("K") IsNot DBNull.Value Then lstitm.SubItems.Add(CStr(row("K")))
             If row.Item("P") IsNot DBNull.Value Then lstitm.SubItems.Add(CStr(row("P")))
             If row.Item("F") IsNot DBNull.Value Then lstitm.SubItems.Add(CStr(row("F")))
-            ' Kcal = K * 4.1 + P * 4.1 + F * 9.3. Example: K 10, P 5, F 2 gives 41 + 20.5 + 18.6 =
-            ' 80.1.
-            rowkcal = CType(row.Item("K"), Double) * 4.1 + CType(row.Item("P"), Double) * 4.1 + CType(row.Item("F"), Double) * 9.3
+            ' Kcal = K * carb_kcal + P * prot_kcal + F * fat_kcal. Example: K 10, P 5, F 2 gives 41
+            ' + 20.5 + 18.6 = 80.1.
+            rowkcal = CType(row.Item("K"), Double) * carb_kcal + CType(row.Item("P"), Double) * prot_kcal + CType(row.Item("F"), Double) * fat_kcal
             kcal += rowkcal
             lstitm.SubItems.Add(CStr(Math.Round(rowkcal, 2))) 'Kcal
             ' The "Ingenting" placeholder still adds 0 to the sums but is never listed, so an

@@ -11,8 +11,8 @@ Public Class Form16
         InitializeComponent()
 
         ' Converted and rounded as when a dish is added to today's intake.
-        Dim kkcal As Double = System.Math.Round(k * 4.1, 2)
-        Dim pkcal As Double = System.Math.Round(p * 4.1, 2)
+        Dim kkcal As Double = System.Math.Round(k * carb_kcal, 2)
+        Dim pkcal As Double = System.Math.Round(p * prot_kcal, 2)
         Dim fkcal As Double = System.Math.Round(f * fat_kcal, 2)
         Dim totkcal As Double = System.Math.Round(kkcal + pkcal + fkcal, 2)
 

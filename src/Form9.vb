@@ -27,8 +27,7 @@ Public Class Form9
     'sidnummer
     Private page As Int32
     ''' <summary>
-    ''' The page count. It must match the page 21 close check in loadpage and the designer's
-    ''' ProgressBar maximum.
+    ''' The page count. It must match the designer's ProgressBar maximum.
     ''' </summary>
     Private Const lastpage As Int32 = 20
     'datainmatningsstrukturer
@@ -44,9 +43,8 @@ Public Class Form9
     ''' </summary>
     Private Sub loadpage(ByVal p As Int32)
         page = p
-        ' Page 21 is one past lastpage, so Avsluta on the last page closes the form. This literal
-        ' must change together with lastpage.
-        If page = 21 Then Me.Close() : Exit Sub
+        ' One past lastpage, so Avsluta on the last page closes the form.
+        If page = lastpage + 1 Then Me.Close() : Exit Sub
         NumericUpDown1.Visible = False
         NumericUpDown1.ResetText()
         ' Preloads the stored answer so that going back shows the earlier input. Pages without
